@@ -1,0 +1,3 @@
+Public Class hilfe
+
+End Class
