@@ -23,6 +23,11 @@ Partial Public Class Agents
         End Try
     End Sub
     '
+    Private Sub Ueberschrift_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        ' The offset from the cursor to the form's corner, kept while the title is dragged.
+        mouseoffset = New Point(-e.X - Ueberschrift.Left, -e.Y - Ueberschrift.Top)
+    End Sub
+    '
     Private Sub ListView1_DoubleClick(sender As Object, e As EventArgs) Handles ListView1.DoubleClick
         On Error Resume Next
         Dim pointxy As Integer

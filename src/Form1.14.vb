@@ -13,7 +13,7 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     Dim pbxbroken As Boolean = True
-    Dim pollActive As Integer = 0
+    Friend pollActive As Integer = 0
 
     Public Sub New()
         AGsend = New String(101, 100) {}
@@ -186,12 +186,12 @@ Partial Public Class Form1
 
     Public Sub WarteCF()
         Try
-            Dim sec As Double = Timer
+            Dim sec As Double = DateAndTime.Timer
             Do
                 ' DoEvents keeps the form responsive, so timer ticks and clicks can run in the
                 ' middle of this wait.
                 Application.DoEvents()
-            Loop Until Val(Timer) - Val(sec) > 1
+            Loop Until Val(DateAndTime.Timer) - Val(sec) > 1
         Catch ex As Exception
             Meldung("Error in Waiting for CF " & Err.Number.ToString)
         End Try

@@ -16,10 +16,10 @@ Partial Public Class Form1
     Public Sub ErrorLog(ByVal Mess As String)
         Try
             If ErrRecur Then
-                Dim LogTime As Double = Timer
+                Dim LogTime As Double = DateAndTime.Timer
                 Do
                     Application.DoEvents()
-                    If Val(Timer) - Val(LogTime) > 0.1 Then ErrRecur = False
+                    If Val(DateAndTime.Timer) - Val(LogTime) > 0.1 Then ErrRecur = False
                 Loop While ErrRecur ' Warten bis Datei freigeben
             End If
             ErrRecur = True

@@ -71,10 +71,10 @@ Partial Public Class myPBX
             If tracerecur Then
                 ' Wait at most 0.1 s, pumping messages, for an earlier trace write to finish, then
                 ' take the write over anyway.
-                myDBGstart = Timer
+                myDBGstart = DateAndTime.Timer
                 Do
                     Application.DoEvents()
-                    If Val(Timer) - Val(myDBGstart) > 0.1 Then tracerecur = False
+                    If Val(DateAndTime.Timer) - Val(myDBGstart) > 0.1 Then tracerecur = False
                 Loop Until tracerecur = False
             End If
             tracerecur = True

@@ -1,0 +1,133 @@
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Threading
+
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Public Delegate Sub threadentry(ByRef f As Form1)
+
+    ''' <summary>
+    ''' Set by reconnect when the queue user's group forwards are to be left alone (myPBX reads it).
+    ''' </summary>
+    Public CFUdis As Boolean
+
+    ''' <summary>
+    ''' Remote answer rings for the clients' 40 command: row 0 holds the write counter (0, 0) and
+    ''' the read pointer (0, 1); rows 1 to 99 the entries.
+    ''' </summary>
+    Public RemoteC(99, 1) As String
+    Public RemAnsw(99, 1) As String
+
+    Private Delegate Sub ItemSetter(ByVal s As String)
+
+    ''' <summary>
+    ''' Accepts the agent and wallboard clients on ipendpoint; each one gets its own reading thread.
+    ''' </summary>
+    Private Sub ListenToNewConnection()
+        Try
+            server = New TcpListener(ipendpoint)
+            server.Start()
+            Do
+                Dim tcp As TcpClient = server.AcceptTcpClient()
+                Dim con As New Connection()
+                con.stream = tcp.GetStream()
+                con.streamr = New StreamReader(con.stream)
+                con.streamw = New StreamWriter(con.stream)
+                con.streamw.AutoFlush = True
+                con.nick = tcp.Client.RemoteEndPoint.ToString()
+                SyncLock list
+                    list.Add(con)
+                End SyncLock
+                Dim reader As New Thread(Sub() ListenToConnection(con))
+                reader.IsBackground = True
+                reader.Start()
+            Loop
+        Catch ex As Exception
+            ErrorLog(Now & " Event: client listener stopped " & ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes a line to every client; a client that can no longer be written to is dropped.
+    ''' </summary>
+    Public Sub SendToAllClients(ByVal msg As String)
+        SyncLock list
+            For i As Integer = list.Count - 1 To 0 Step -1
+                Try
+                    list(i).streamw.WriteLine(msg)
+                Catch ex As Exception
+                    Try
+                        list(i).stream.Close()
+                    Catch
+                    End Try
+                    list.RemoveAt(i)
+                End Try
+            Next
+        End SyncLock
+    End Sub
+
+    ''' <summary>
+    ''' Queues a job for reconnect (71 call, 74 connect/clear, 75 redirect, 15 pause end).
+    ''' </summary>
+    Public Sub SetItems(ByVal s As String)
+        If JobBuffer.InvokeRequired Then
+            JobBuffer.Invoke(New ItemSetter(AddressOf SetItems), s)
+        Else
+            JobBuffer.Items.Add(s)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Removes the job reconnect has just carried out.
+    ''' </summary>
+    Public Sub ClearItem()
+        If JobBuffer.Items.Count > 0 Then JobBuffer.Items.RemoveAt(0)
+    End Sub
+
+    ''' <summary>
+    ''' Queues an agent's group change (IN / OU + cn &amp;# group) or a consult item (CS / CC) for
+    ''' the MasterTimer.
+    ''' </summary>
+    Public Sub MasterItem(ByVal item As String)
+        If MasterBuffer.InvokeRequired Then
+            MasterBuffer.Invoke(New ItemSetter(AddressOf MasterItem), item)
+        Else
+            MasterBuffer.Items.Add(item)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' True when the group named in a client's cn&amp;#group is this iQM's queue group (primary)
+    ''' or its second queue group (not primary).
+    ''' </summary>
+    Function GruppenCheck(ByVal primary As Boolean, ByVal satz As String) As Boolean
+        Dim grp As String = ""
+        If InStr(satz, "&#") > 0 Then grp = Mid(satz, InStr(satz, "&#") + 2)
+        If primary Then Return grp <> "" And grp = GroupName
+        Return grp <> "" And grp = SWQGroup
+    End Function
+
+    ''' <summary>
+    ''' The waiting call is counted.
+    ''' </summary>
+    Public Sub CheckCall(ByRef ok As Boolean)
+        ok = True
+    End Sub
+
+    ''' <summary>
+    ''' Logs a call-back or recall event in the monthly IVR log of the data folder.
+    ''' </summary>
+    Public Sub IVRlogSave(ByVal kind As String, ByVal action As String, ByVal result As String, ByVal number As String, ByVal agent As String, ByVal time As String, ByVal note As String)
+        Try
+            Dim logFile As String = Pfad & "iQM_IVR_" & CleariQMName & "_" & Now.Year.ToString("0000") & "_" & Now.Month.ToString("00") & ".csv"
+            SyncLock RemoteC
+                My.Computer.FileSystem.WriteAllText(logFile, Now.ToString("dd.MM.yyyy HH:mm:ss") & ";" & kind & ";" & action & ";" & result & ";" & number & ";" & agent & ";" & time & ";" & Replace(note, vbCrLf, " ") & vbCrLf, True)
+            End SyncLock
+        Catch ex As Exception
+            ErrorLog(Now & " Error in IVRlogSave " & ex.Message)
+        End Try
+    End Sub
+
+End Class
