@@ -702,7 +702,7 @@ Partial Public Class Form1
                         ' Frees file number 1 in case an earlier pass left it open.
                         FileClose(1)
                         'Ha, ha Notlösung wegens Liste
-                        FileOpen(1, Pfad & "iQMagentList.txt", OpenMode.Input)
+                        FileOpen(1, Pfad & "iQMagentlist.txt", OpenMode.Input)
                         Agents.Ueberschrift.Text = "Agents (file " & Pfad & "iQMagentlist.txt)"
                         Do
                             Try

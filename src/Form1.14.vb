@@ -67,6 +67,11 @@ Partial Public Class Form1
         TMPsuper = New String(5, 2) {}
         myDay = New String(100) {}
         oldDay = New String(100) {}
+        M15di = New String(3, 13) {}
+        MisC = New Object(20, 5) {}
+        RegText = New String(999, 1) {}
+        CFtable = New String(100, 6) {}
+        CFBool = New Boolean(100, 1) {}
         InitializeComponent()
     End Sub
 

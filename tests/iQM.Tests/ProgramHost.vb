@@ -1,0 +1,95 @@
+Imports System.Windows.Forms
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Starts the program's main window as My.Application does (My.Forms.Form1, on a UI thread of its
+''' own) with a data folder that the test fills, and runs code on that thread.
+''' </summary>
+Public Class ProgramHost
+    Public Shared Form As iQM.Form1
+    Public Shared DataDir As String
+    ''' <summary>The window thread's context: My.Forms is per thread, so the program's forms are reached there only.</summary>
+    Private Shared Ui As SynchronizationContext
+
+    ''' <summary>A new, empty data folder with an iQM_Setup.xml made of the given elements.</summary>
+    Public Shared Function NewDataDir(setupElements As String) As String
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "iqmtest_" & Guid.NewGuid().ToString("N")) & "/"
+        Directory.CreateDirectory(dir)
+        File.WriteAllText(dir & "iQM_Setup.xml", "<?xml version=""1.0"" encoding=""utf-8""?>" & vbLf & "<Setup>" & vbLf & setupElements & vbLf & "</Setup>" & vbLf)
+        Return dir
+    End Function
+
+    ''' <summary>Starts the program on dataDir (the folder iQM_Logdir.txt names) and waits until its Load has run.</summary>
+    Public Shared Function Start(dataDir As String) As iQM.Form1
+        [Stop]()
+        ProgramHost.DataDir = dataDir
+        Directory.SetCurrentDirectory(dataDir)
+        File.WriteAllText(dataDir & "iQM_Logdir.txt", dataDir & vbLf)
+        Dim ready As New ManualResetEvent(False)
+        Dim uiThread As New Thread(Sub()
+                                       Form = iQM.My.MyProject.Forms.Form1
+                                       AddHandler Form.Load, Sub()
+                                                                 Ui = SynchronizationContext.Current
+                                                                 ready.Set()
+                                                             End Sub
+                                       Application.Run(Form)
+                                   End Sub)
+        uiThread.SetApartmentState(ApartmentState.STA)
+        uiThread.IsBackground = True
+        uiThread.Start()
+        Assert.True(ready.WaitOne(60000), "the main window did not open")
+        OnUi(Sub() Application.DoEvents())
+        Return Form
+    End Function
+
+    ''' <summary>
+    ''' Ends the running window without its closing handler (which ends the whole process) and
+    ''' drops the default instances of the program's forms, so the next Start is a new start.
+    ''' </summary>
+    Public Shared Sub [Stop]()
+        If Form Is Nothing Then Return
+        OnUi(Sub()
+                 iQM.My.MyProject.Forms.setup = Nothing
+                 iQM.My.MyProject.Forms.Agents = Nothing
+                 iQM.My.MyProject.Forms.Form1 = Nothing
+             End Sub)
+        Form = Nothing
+    End Sub
+
+    ''' <summary>Runs code on the window's thread; an exception there fails the test.</summary>
+    Public Shared Sub OnUi(action As Action)
+        Dim failure As Exception = Nothing
+        Ui.Send(Sub()
+                    Try
+                        action()
+                    Catch ex As Exception
+                        failure = ex
+                    End Try
+                End Sub, Nothing)
+        If failure IsNot Nothing Then Throw New Exception("on the window's thread: " & failure.Message, failure)
+    End Sub
+
+    Public Shared Function OnUi(Of T)(func As Func(Of T)) As T
+        Dim result As T
+        OnUi(Sub() result = func())
+        Return result
+    End Function
+
+    ''' <summary>Waits until the condition, read on the window's thread, holds.</summary>
+    Public Shared Function WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 20) As Boolean
+        Dim until As DateTime = DateTime.Now.AddSeconds(seconds)
+        Do
+            If OnUi(condition) Then Return True
+            Thread.Sleep(200)
+        Loop While DateTime.Now < until
+        Return False
+    End Function
+
+    ''' <summary>The program's event log of this run.</summary>
+    Public Shared Function EventLog() As String
+        Dim f As String = DataDir & "iQM_Event_Log.txt"
+        If File.Exists(f) Then Return File.ReadAllText(f)
+        Return ""
+    End Function
+End Class
