@@ -130,4 +130,8 @@ Partial Public Class Form1
         End Try
     End Sub
 
+    ' TODO scaffold (issue "Agents window"): Listen must get its real behaviour.
+    Private Sub Listen()
+    End Sub
+
 End Class
