@@ -125,7 +125,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub ResetButt_Click(sender As Object, e As EventArgs) 'Testbutton to reset HI Table
+    Private Sub ResetButt_Click(sender As Object, e As EventArgs) Handles ResetButt.Click 'Testbutton to reset HI Table
         Try
             ' The figures are saved before the fields are cleared. Swapping these steps would save
             ' the blanked values.
@@ -151,6 +151,8 @@ Partial Public Class Form1
             AH02PA.Text = "---" 'Daily HI total process answer acc.
 
             AH02AC.Text = "---" 'Daily HI Answered Calls
+            AH02AC.Tag = "" 'running mean of the waiting calls starts again
+            AH02PC.Tag = ""
             AH02AWM.Text = "--" 'Daily HI total Answered Work minutes
             AH02AWS.Text = "--"
             AH02AA.Text = "--" 'Daily HI total Answered answer acc.

@@ -29,15 +29,17 @@ Partial Public Class Form1
             Dim ATwentyFour As Integer = Now.Year
             Dim ADayNow As Integer = Now.Day - 1
             Dim AMonthNow As Integer = Now.Month
-            ' At 00:00 on day 1, the record still belongs to the month before. It goes to that
-            ' month's file with NewFileName set. On 1 January this also steps the year back,
-            ' giving _2023_12 for a 2024 start.
-            If Now.Hour = 0 And quart = 0 AndAlso ADayNow = 0 Then  'new start of day
+            ' At 00:00 the record (24:00) still belongs to the day before: NewFileName dates it
+            ' back. On day 1 it also goes to the month before's file. On 1 January this also
+            ' steps the year back, giving _2023_12 for a 2024 start.
+            If Now.Hour = 0 And quart = 0 Then  'new start of day
                 NewFileName = True
-                AMonthNow = AMonthNow - 1
-                If AMonthNow = 0 Then
-                    ATwentyFour = ATwentyFour - 1
-                    AMonthNow = "12"
+                If ADayNow = 0 Then
+                    AMonthNow = AMonthNow - 1
+                    If AMonthNow = 0 Then
+                        ATwentyFour = ATwentyFour - 1
+                        AMonthNow = "12"
+                    End If
                 End If
             End If
 

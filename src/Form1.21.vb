@@ -240,7 +240,6 @@ Partial Public Class Form1
     Private Sub LogONOFF_Click(sender As System.Object, e As System.EventArgs) Handles LogONOFF.Click 'iQM40
 
         BerechneGestern()
-        Return
 
         On Error Resume Next
         If LogONOFF.Tag = "" Then
