@@ -90,7 +90,9 @@ Partial Public Class Form1
             If Not File12open Then
                 WQLogOeffnen(filename)
             End If
-            ' Peaks and the quarter data are refreshed before the line is built from M15di.
+            ' Peaks and the quarter data are refreshed before the line is built from M15di;
+            ' Dumpkey keeps SetSpitze from counting a waiting second here.
+            Dumpkey = True
             SetSpitze()
             My15Info(Quart)
             ' check if file is open else error 
