@@ -11,8 +11,9 @@ Partial Public Class Form1
         Dim Beginn As Double = DateAndTime.Timer
         Dim q As Integer = Now.Minute \ 15
         Dim heute As String = Now.Day.ToString("00") & "." & Now.Month.ToString("00") & "." & Now.Year.ToString
+        ' The designer starts the timer: a tick before LoadCNT (which sets AH08.Tag) has no figures.
         ' BKGFlag keeps a tick that pumps messages (mail, log) from starting another one.
-        If BKGFlag Then Exit Sub
+        If BKGFlag Or AH08.Tag Is Nothing Then Exit Sub
         BKGFlag = True
         BKGToadd = 0
         Try
