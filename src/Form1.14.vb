@@ -615,7 +615,7 @@ Partial Public Class Form1
         End Try
     End Sub 'OutLoadField
 
-    Private Sub ClearCamp_Click(sender As Object, e As EventArgs)
+    Private Sub ClearCamp_Click(sender As Object, e As EventArgs) Handles ClearCamp.Click
 
         DeleteCampaign()
     End Sub
