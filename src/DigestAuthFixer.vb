@@ -14,7 +14,8 @@ Public Class DigestAuthFixer
     End Sub
 
     ''' <summary>
-    ''' Requests host + dir and returns the body. delete sends DELETE instead of GET. The fourth,
+    ''' Requests host + dir with the credentials given to New (every caller passes the same user and
+    ''' pass here again) and returns the body. delete sends DELETE instead of GET. The fourth,
     ''' seventh and eighth arguments are False, False and "" in every call and are not used.
     ''' </summary>
     Function GrabResponse(ByVal dir As String, ByVal host As String, ByVal delete As Boolean, ByVal p4 As Boolean, ByVal user As String, ByVal pass As String, ByVal p7 As Boolean, ByVal p8 As String) As String
