@@ -81,7 +81,7 @@ Partial Public Class Form1
     Public Sub callReconnect(ByRef f As iQM.Form1)
         reconnect()
     End Sub
-    Private Sub LinkCheck_Tick(sender As Object, e As EventArgs)
+    Private Sub LinkCheck_Tick(sender As Object, e As EventArgs) Handles LinkCheck.Tick
 
         Try
             tTick += 1

@@ -368,7 +368,7 @@ Partial Public Class Form1
             SpitzRekur = False
         End Try
     End Sub
-    Private Sub SekTimer_Tick(sender As Object, e As EventArgs)
+    Private Sub SekTimer_Tick(sender As Object, e As EventArgs) Handles SekTimer.Tick
         Dim mk As Integer
         Try
             If Supervisor Then
