@@ -1864,7 +1864,7 @@ Partial Public Class myPBX
                                         Else
                                             HUP = Now
                                         End If
-                                        HUPspan = tHnow.Subtract(HUP)
+                                        HUPspan = Now.Subtract(HUP)
                                         ' HUPS counts only the minutes and seconds of the span;
                                         ' hours are dropped, so a wait of 1 h 2 min 5 s gives 125.
                                         ' The sign is dropped too, so a start stamp in the future
