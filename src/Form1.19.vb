@@ -258,9 +258,8 @@ Partial Public Class Form1
             LoescheTagHeraus(Pfad, myZeit)
             FuegeAgDazu(myZeit, False)
             DateiReadWrite(myZeit)
-            ' The copy is mailed through WQ_CSV, so it depends on SendWQ rather than SendAgent.
-            ' The subject reads "Statistic AG " plus the name.
-            WQ_CSV(myZeit, "AG")
+            ' Mailed as "Statistic AG " plus the name when SendAgent is checked.
+            Time_CSV(myZeit)
         Catch ex As Exception
             ErrorLog(Now & " Error in ManAGdump " & Err.Number.ToString)
         End Try
@@ -303,7 +302,7 @@ Partial Public Class Form1
 
             If Not My.Computer.FileSystem.FileExists(Pfad & myTitel & ".csv") Then
                 My15Info(iquarter)
-                AgentenLogOeffnen(myTitel & ".csv")
+                WQLogOeffnen(myTitel & ".csv")
                 FileClose(12)
                 File12open = False
                 DateiReadOnly(myTitel & ".csv")
@@ -355,7 +354,7 @@ Partial Public Class Form1
                     mySTR = LineInput(14)
                     ' Rows whose first two characters equal today's day number are left out. For
                     ' example, on day 12 every row starting with "12" is dropped.
-                    If Mid(mySTR, 1, 2) = Now.Day.ToString Then
+                    If Mid(mySTR, 1, 2) = Now.Day.ToString("00") Then
                         ' skip printing
                     Else
                         PrintLine(15, mySTR)
