@@ -258,7 +258,7 @@ Partial Public Class Form1
             LoescheTagHeraus(Pfad, myZeit)
             FuegeAgDazu(myZeit, False)
             DateiReadWrite(myZeit)
-            ' Mailed as "Statistic AG " plus the name when SendAgent is checked.
+            ' The copy is mailed as "Statistic AG " plus the name when SendAgent is checked.
             Time_CSV(myZeit)
         Catch ex As Exception
             ErrorLog(Now & " Error in ManAGdump " & Err.Number.ToString)
@@ -353,7 +353,7 @@ Partial Public Class Form1
                 Do
                     mySTR = LineInput(14)
                     ' Rows whose first two characters equal today's day number are left out. For
-                    ' example, on day 12 every row starting with "12" is dropped.
+                    ' example, on day 7 every row starting with "07" is dropped.
                     If Mid(mySTR, 1, 2) = Now.Day.ToString("00") Then
                         ' skip printing
                     Else

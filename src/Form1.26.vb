@@ -50,6 +50,8 @@ Partial Public Class Form1
         Using Nachricht As New MailMessage(Absender, setup.emailAccount.Text)
             Nachricht.Subject = emailBuffer(Lesepointer, 0)
             If File.Exists(emailBuffer(Lesepointer, 1)) Then
+                ' An empty text, not none: Mono's SmtpClient fails on a mail with attachment and no body.
+                Nachricht.Body = ""
                 Nachricht.Attachments.Add(New Attachment(emailBuffer(Lesepointer, 1)))
             Else
                 Nachricht.Body = emailBuffer(Lesepointer, 1)

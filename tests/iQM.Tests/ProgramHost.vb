@@ -11,6 +11,11 @@ Public Class ProgramHost
     Public Shared DataDir As String
     ''' <summary>The window thread's context: My.Forms is per thread, so the program's forms are reached there only.</summary>
     Private Shared Ui As SynchronizationContext
+    ''' <summary>
+    ''' A control made on the window thread of this start: Mono's synchronization context sends to
+    ''' the first window thread of the process, which has ended after a Stop.
+    ''' </summary>
+    Private Shared UiControl As Control
 
     ''' <summary>A new, empty data folder with an iQM_Setup.xml made of the given elements.</summary>
     Public Shared Function NewDataDir(setupElements As String) As String
@@ -31,6 +36,8 @@ Public Class ProgramHost
                                        Form = iQM.My.MyProject.Forms.Form1
                                        AddHandler Form.Load, Sub()
                                                                  Ui = SynchronizationContext.Current
+                                                                 UiControl = New Control()
+                                                                 UiControl.Handle.ToString()
                                                                  ready.Set()
                                                              End Sub
                                        Application.Run(Form)
@@ -60,13 +67,13 @@ Public Class ProgramHost
     ''' <summary>Runs code on the window's thread; an exception there fails the test.</summary>
     Public Shared Sub OnUi(action As Action)
         Dim failure As Exception = Nothing
-        Ui.Send(Sub()
-                    Try
-                        action()
-                    Catch ex As Exception
-                        failure = ex
-                    End Try
-                End Sub, Nothing)
+        UiControl.Invoke(New MethodInvoker(Sub()
+                                               Try
+                                                   action()
+                                               Catch ex As Exception
+                                                   failure = ex
+                                               End Try
+                                           End Sub))
         If failure IsNot Nothing Then Throw New Exception("on the window's thread: " & failure.Message, failure)
     End Sub
 
