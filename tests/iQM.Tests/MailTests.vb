@@ -21,14 +21,14 @@ Public Class MailTests
     End Sub
 
     ''' <summary>Starts the program on a PBX address where nothing listens, as a service start (IQMPATH) does.</summary>
-    Private Shared Function StartWith(logging As String) As iQM.Form1
+    Private Shared Function StartWith(logging As String, Optional agentLogging As String = "SendAgent=""ON"" SendWQ=""ON""") As iQM.Form1
         Dim dir As String = ProgramHost.NewDataDir(
             "<COMMUNICATION Ip_Address=""127.0.0.1:18201"" ServerPort=""18210"" IPadapter=""127.0.0.1"" />" & vbLf &
             "<SOAP SOAP_user=""SOAP"" />" & vbLf &
             "<QUEUE Queue_Name=""Queue1"" />" & vbLf &
             "<LOGGING CSV="";"" " & logging & " />" & vbLf &
             "<LAYOUT MonitorLabel=""Hotline"" Language=""English"" />" & vbLf &
-            "<AGENTLOGGING AgentLog=""ON"" SendAgent=""ON"" SendWQ=""ON"" />")
+            "<AGENTLOGGING AgentLog=""ON"" " & agentLogging & " />")
         ' A start with IQMPATH= on its command line sets DienstMode: a failed PBX login is logged, not asked about.
         iQM.Form1.DienstMode = True
         Return ProgramHost.Start(dir)
@@ -81,6 +81,22 @@ Public Class MailTests
         ' The WQ log's own header (not the agent log's), then the dump's line of today.
         Assert.StartsWith("DD;MM;hh;mm;", csv(0))
         Assert.StartsWith(Now.ToString("dd;MM;"), csv(csv.Length - 1))
+        ' The monthly file the first dump made is a WQ log too, and the copies were made from it.
+        Assert.StartsWith("DD;MM;hh;mm;", File.ReadAllText(ProgramHost.DataDir & "iQM_WQ_Queue1_" & Now.ToString("yyyy_MM") & ".csv"))
+        Assert.DoesNotContain("in filecopy", ProgramHost.EventLog())
+    End Sub
+
+    <Fact>
+    Public Sub DumpStatMailsTheAgentCsvUnderSendAgent()
+        Sink = New SmtpSink(SmtpPort)
+        Dim f As iQM.Form1 = StartWith(ViaSmtp, "SendAgent=""ON"" SendWQ=""OFF""")
+        ProgramHost.OnUi(Sub()
+                             f.DumpStat.PerformClick()
+                             f.SendEmails()
+                         End Sub)
+        Assert.True(Sink.WaitFor(1), "no mail arrived")
+        Assert.Contains("Subject: Statistic AG Queue1", Sink.Mails(0))
+        Assert.Contains("filename=iQM_AG_Queue1_" & Now.ToString("yyyy_MM_dd_"), Sink.Mails(0))
     End Sub
 
     <Fact>
