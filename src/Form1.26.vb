@@ -19,7 +19,12 @@ Partial Public Class Form1
                 ' The pointer moves before the send, so a mail that fails is logged and dropped.
                 emailBuffer(0, 1) = Str(Lesepointer)
                 If setup.emailDomain.Text = "" And setup.emailServer.Text = "" Then
-                    myOutlook(emailBuffer(Lesepointer, 0), emailBuffer(Lesepointer, 1), Lesepointer)
+                    ' A file named in column 1 goes as attachment (myOutlook adds it), not as text.
+                    If File.Exists(emailBuffer(Lesepointer, 1)) Then
+                        myOutlook(emailBuffer(Lesepointer, 0), "", Lesepointer)
+                    Else
+                        myOutlook(emailBuffer(Lesepointer, 0), emailBuffer(Lesepointer, 1), Lesepointer)
+                    End If
                 Else
                     SMTPmail(Lesepointer)
                 End If
