@@ -130,8 +130,77 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    ' TODO scaffold (issue "Agents window"): Listen must get its real behaviour.
+    ''' <summary>
+    ''' Reads the master iQM's lines: "iQM:17" + its GR01 (2) + wrap-up (3) + its queue user gives
+    ''' the second queue's agent count and wrap-up when that queue user is our SWQQueueUser.
+    ''' </summary>
     Private Sub Listen()
+        Dim line As String
+        Try
+            Do
+                line = Masterstreamr.ReadLine()
+                If line Is Nothing Then Exit Do
+                If Mid(line, 1, 6) = "iQM:17" AndAlso SWQQueueUser = Mid(line, 12, 60) Then
+                    MemGr02 = Val(Mid(line, 7, 2))
+                    Wup2WQ = Val(Mid(line, 9, 3))
+                End If
+            Loop
+            ErrorLog(Now & " Event: master link closed")
+        Catch ex As Exception
+            errMastert = Now
+            ErrorLog(Now & " Event: master link lost " & ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Shows the Agents window (filled at start, hidden by its exit for reuse).
+    ''' </summary>
+    Private Sub AgShow_Click(sender As Object, e As EventArgs) Handles AgShow.Click
+        Agents.Show()
+        Agents.BringToFront()
+    End Sub
+
+    ''' <summary>
+    ''' Takes the queued items under the Mtimer lock and carries them out on the PBX: IN / OU + cn
+    ''' &amp;# group set the dyn attribute of that group in the user's object (Admin show, then
+    ''' modify). Each item is carried out once.
+    ''' </summary>
+    Private Sub MasterTimer_Tick(sender As Object, e As EventArgs) Handles MasterTimer.Tick
+        Dim item, cn, grp, userXml, dyn As String
+        Dim p As Integer
+        If Mtimer Or MasterBuffer.Items.Count = 0 Then Exit Sub
+        Mtimer = True
+        For Each o As Object In MasterBuffer.Items
+            MasterArbeitsbuffer.Items.Add(o)
+        Next
+        MasterBuffer.Items.Clear()
+        Mtimer = False
+        Do While MasterArbeitsbuffer.Items.Count > 0
+            item = MasterArbeitsbuffer.Items(0)
+            MasterArbeitsbuffer.Items.RemoveAt(0)
+            Try
+                Select Case Mid(item, 1, 2)
+                    Case "IN", "OU"
+                        cn = Mid(item, 3, InStr(item & "&#", "&#") - 3)
+                        grp = Mid(item, Len(cn) + 5)
+                        userXml = pbxTimer.Admin("<show><user cn='" & System.Security.SecurityElement.Escape(cn) & "'/></show>")
+                        dyn = "<grp name=" & Chr(34) & grp & Chr(34) & " dyn=" & Chr(34)
+                        p = InStr(userXml, dyn)
+                        If grp <> "" And p > 0 Then
+                            userXml = Mid(userXml, 1, p - 1 + Len(dyn)) & IIf(Mid(item, 1, 2) = "IN", "in", "out") & Mid(userXml, InStr(p + Len(dyn), userXml, Chr(34)))
+                            pbxTimer.Admin("<modify>" & Replace(Replace(userXml, "<show>", ""), "</show>", "") & "</modify>")
+                            ErrorLog(Now & " Event: agent " & cn & IIf(Mid(item, 1, 2) = "IN", " in ", " out of ") & "group " & grp)
+                        Else
+                            ErrorLog(Now & " Event: agent " & cn & " has no dynamic group " & grp & " on the PBX")
+                        End If
+                    Case Else
+                        ' CS / CC (consult call and callback of a client) have no PBX operation.
+                        ErrorLog(Now & " Event: consult item " & item)
+                End Select
+            Catch ex As Exception
+                ErrorLog(Now & " Error in MasterTimer " & item & " " & ex.Message)
+            End Try
+        Loop
     End Sub
 
 End Class

@@ -70,6 +70,7 @@ Partial Public Class Form1
 
                 Try
                     SATZ = con.streamr.ReadLine()
+                    If SATZ Is Nothing Then Err.Raise(57) ' the client has closed: lost connection
                     rp = 1
                     If Mid(SATZ, 1, 2) = "00" Then
                         If ClientpW = "" Then
