@@ -1115,7 +1115,6 @@ Partial Public Class Form1
                 Agents.Label10.Text = Label10.Text
                 Agents.Label12.Text = Label12.Text
                 Agents.Label87.Text = Label87.Text
-                Dim colHead(7) As String
                 With Agents.ListView1
                     .Items.Clear()
                     .Columns.Clear()
@@ -1130,89 +1129,7 @@ Partial Public Class Form1
                     .Columns.Add("Actual Party", 160, HorizontalAlignment.Center)
 
                     For sdr = 1 To AgentCNT
-                        colHead(0) = Agent(sdr, 0)
-                        colHead(1) = Agent(sdr, 1)
-                        If Agent(sdr, 3) = "True" Then
-                            colHead(2) = YesDummy.Text
-                        Else
-                            colHead(2) = NoDummy.Text
-                        End If
-                        ' With a second queue, Status, Presence and Party sit at indices 4 to 6.
-                        ' Without it they sit at 3 to 5.
-                        If Not SWQQueueUser = "" Then
-                            If Agent(sdr, 14) = "True" Then
-                                colHead(3) = YesDummy.Text
-                            Else
-                                colHead(3) = NoDummy.Text
-                            End If
-                            If Val(Agent(sdr, 6)) > 0 Then
-                                colHead(4) = "WRAPUP"
-                            Else
-                                If Agent(sdr, 4) = "True" Then
-                                    colHead(4) = FreiDummy.Text
-                                Else
-                                    If Agent(sdr, 7) = "True" Then
-                                        colHead(4) = Label89.Text
-                                        colHead(6) = ""
-                                    Else
-                                        colHead(4) = AC06.Text
-                                    End If
-                                End If
-                            End If
-                            'Registrierung fehlgeschlagen/nicht möglich Eintrag reinpressen.
-                            If Agent(sdr, 32) = "0" Or Agent(sdr, 32) = "2" Then
-                                If Agent(sdr, 35) = "1" Then
-                                    colHead(3) = "DEREG!/FORK"
-                                Else
-                                    colHead(3) = "DEREG!"
-                                End If
-                            End If
-
-                            colHead(6) = Agent(sdr, 8)
-                            If Agent(sdr, 5) = "True" Then
-                                colHead(5) = OnDummy.Text
-                            Else
-                                colHead(5) = OffDummy.Text
-                            End If
-                        Else
-                            If Agent(sdr, 4) = "True" Then
-                                colHead(3) = FreiDummy.Text
-                            Else
-                                If Val(Agent(sdr, 6)) > 0 Then
-                                    colHead(3) = "WRAPUP"
-                                Else
-                                    If Agent(sdr, 4) = "True" Then
-                                        If Agent(sdr, 7) = "True" Then
-                                            colHead(3) = Label89.Text
-                                            colHead(6) = ""
-                                        Else
-                                            colHead(3) = FreiDummy.Text
-                                        End If
-                                    Else
-                                        If Agent(sdr, 7) = "True" Then
-                                            colHead(3) = Label89.Text
-                                        Else
-                                            colHead(3) = AC06.Text
-                                        End If
-                                    End If
-                                End If
-                            End If
-                            'Registrierung fehlgeschlagen/nicht möglich Eintrag reinpressen.
-                            If Agent(sdr, 32) = "0" Or Agent(sdr, 32) = "2" Then
-                                If Agent(sdr, 35) = "1" Then
-                                    colHead(3) = "DEREG!/FORK"
-                                Else
-                                    colHead(3) = "DEREG!"
-                                End If
-                            End If
-                            colHead(5) = Agent(sdr, 8)
-                            If Agent(sdr, 5) = "True" Then
-                                colHead(4) = OnDummy.Text
-                            Else
-                                colHead(4) = OffDummy.Text
-                            End If
-                        End If
-                        Dim itm As New ListViewItem(colHead)
+                        Dim itm As New ListViewItem(AgentZeile(sdr))
                         Agents.ListView1.Items.Add(itm)
                     Next
 

@@ -153,6 +153,110 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
+    ''' The Agents window's row of agent sdr: extension, name, in the queue(s), status, presence, party.
+    ''' </summary>
+    Function AgentZeile(ByVal sdr As Integer) As String()
+                Dim colHead(7) As String
+                        colHead(0) = Agent(sdr, 0)
+                        colHead(1) = Agent(sdr, 1)
+                        If Agent(sdr, 3) = "True" Then
+                            colHead(2) = YesDummy.Text
+                        Else
+                            colHead(2) = NoDummy.Text
+                        End If
+                        ' With a second queue, Status, Presence and Party sit at indices 4 to 6.
+                        ' Without it they sit at 3 to 5.
+                        If Not SWQQueueUser = "" Then
+                            If Agent(sdr, 14) = "True" Then
+                                colHead(3) = YesDummy.Text
+                            Else
+                                colHead(3) = NoDummy.Text
+                            End If
+                            If Val(Agent(sdr, 6)) > 0 Then
+                                colHead(4) = "WRAPUP"
+                            Else
+                                If Agent(sdr, 4) = "True" Then
+                                    colHead(4) = FreiDummy.Text
+                                Else
+                                    If Agent(sdr, 7) = "True" Then
+                                        colHead(4) = Label89.Text
+                                        colHead(6) = ""
+                                    Else
+                                        colHead(4) = AC06.Text
+                                    End If
+                                End If
+                            End If
+                            'Registrierung fehlgeschlagen/nicht möglich Eintrag reinpressen.
+                            If Agent(sdr, 32) = "0" Or Agent(sdr, 32) = "2" Then
+                                If Agent(sdr, 35) = "1" Then
+                                    colHead(3) = "DEREG!/FORK"
+                                Else
+                                    colHead(3) = "DEREG!"
+                                End If
+                            End If
+
+                            colHead(6) = Agent(sdr, 8)
+                            If Agent(sdr, 5) = "True" Then
+                                colHead(5) = OnDummy.Text
+                            Else
+                                colHead(5) = OffDummy.Text
+                            End If
+                        Else
+                            If Agent(sdr, 4) = "True" Then
+                                colHead(3) = FreiDummy.Text
+                            Else
+                                If Val(Agent(sdr, 6)) > 0 Then
+                                    colHead(3) = "WRAPUP"
+                                Else
+                                    If Agent(sdr, 4) = "True" Then
+                                        If Agent(sdr, 7) = "True" Then
+                                            colHead(3) = Label89.Text
+                                            colHead(6) = ""
+                                        Else
+                                            colHead(3) = FreiDummy.Text
+                                        End If
+                                    Else
+                                        If Agent(sdr, 7) = "True" Then
+                                            colHead(3) = Label89.Text
+                                        Else
+                                            colHead(3) = AC06.Text
+                                        End If
+                                    End If
+                                End If
+                            End If
+                            'Registrierung fehlgeschlagen/nicht möglich Eintrag reinpressen.
+                            If Agent(sdr, 32) = "0" Or Agent(sdr, 32) = "2" Then
+                                If Agent(sdr, 35) = "1" Then
+                                    colHead(3) = "DEREG!/FORK"
+                                Else
+                                    colHead(3) = "DEREG!"
+                                End If
+                            End If
+                            colHead(5) = Agent(sdr, 8)
+                            If Agent(sdr, 5) = "True" Then
+                                colHead(4) = OnDummy.Text
+                            Else
+                                colHead(4) = OffDummy.Text
+                            End If
+                        End If
+        Return colHead
+    End Function
+
+    ''' <summary>
+    ''' Brings the Agents window's rows up to date after the polls changed the agent table.
+    ''' </summary>
+    Private Sub AgentsAnzeigen()
+        Dim row() As String
+        AgentNews = False
+        For sdr As Integer = 1 To Math.Min(AgentCNT, Agents.ListView1.Items.Count)
+            row = AgentZeile(sdr)
+            For k As Integer = 0 To Agents.ListView1.Items(sdr - 1).SubItems.Count - 1
+                If Agents.ListView1.Items(sdr - 1).SubItems(k).Text <> row(k) Then Agents.ListView1.Items(sdr - 1).SubItems(k).Text = row(k)
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Shows the Agents window (filled at start, hidden by its exit for reuse).
     ''' </summary>
     Private Sub AgShow_Click(sender As Object, e As EventArgs) Handles AgShow.Click
@@ -168,6 +272,7 @@ Partial Public Class Form1
     Private Sub MasterTimer_Tick(sender As Object, e As EventArgs) Handles MasterTimer.Tick
         Dim item, cn, grp, userXml, dyn As String
         Dim p As Integer
+        If AgentNews Then AgentsAnzeigen()
         If Mtimer Or MasterBuffer.Items.Count = 0 Then Exit Sub
         Mtimer = True
         For Each o As Object In MasterBuffer.Items
