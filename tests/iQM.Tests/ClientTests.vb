@@ -1,5 +1,6 @@
 Imports System.Net.Sockets
 Imports System.Reflection
+Imports System.Threading.Tasks
 
 ''' <summary>
 ''' The program started once with the PBX stand-in in-process (a second message loop in one test
@@ -24,7 +25,10 @@ Public Class PbxProgram
             "user cn=Bob e164=202 type=ep groups=Hotline:in",
             "user cn=Carol e164=203 type=ep groups=Hotline:out"})
         Pbx.Start(dir & "scenario.txt", 18520)
-        ProgramHost.Start(dir)
+        ' A program started before in this test process leaves a window thread beside which a
+        ' new one gets no Invoke under Mono: fail then instead of hanging.
+        Dim start As Task = Task.Run(Sub() ProgramHost.Start(dir))
+        Assert.True(start.Wait(90000), "the program did not start (an earlier start in this test process blocks it)")
         Assert.True(ProgramHost.WaitFor(Function() Val(ProgramHost.Form.AG02.Text) = 2, 30), "the agents logged in by the scenario are not shown")
     End Sub
 
