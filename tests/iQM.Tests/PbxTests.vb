@@ -1,0 +1,68 @@
+''' <summary>
+''' The PBX link against the stand-in PBX (stubs/PbxStub, in-process): the queue figures the
+''' program computes from the polls, the credential check and the licence check.
+''' </summary>
+Public Class PbxTests
+    Implements IDisposable
+
+    Private pbx As PbxStub.PbxStub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ProgramHost.Stop()
+        If pbx IsNot Nothing Then pbx.Stop()
+    End Sub
+
+    ''' <summary>Starts the stand-in on port with the given call lines and the program on it with password pw.</summary>
+    Private Sub StartBoth(port As Integer, pw As String, calls As String)
+        Dim dir As String = ProgramHost.NewDataDir(
+            "<COMMUNICATION Ip_Address=""127.0.0.1:" & port & """ Admin_User=""admin"" Admin_PW=""" & pw & """ ServerPort=""0"" HTTPS=""OFF"" />" & vbLf &
+            "<SOAP SOAP_user=""SOAP"" />" & vbLf &
+            "<QUEUE Queue_Name=""Queue1"" MinDuration=""3"" />" & vbLf &
+            "<LAYOUT MonitorLabel=""Hotline"" Language=""English"" />")
+        File.WriteAllText(dir & "scenario.txt",
+            "login admin pbxpw" & vbLf &
+            "user cn=SOAP type=ep groups=Hotline" & vbLf &
+            "user cn=Queue1 e164=100 type=waiting primary=Hotline groups=Hotline:active" & vbLf &
+            "user cn=Alice e164=201 type=ep groups=Hotline:in" & vbLf &
+            "user cn=Bob e164=202 type=ep groups=Hotline:out" & vbLf & calls)
+        pbx = New PbxStub.PbxStub()
+        pbx.Start(dir & "scenario.txt", port)
+        MonoPump.Ensure()
+        ProgramHost.Start(dir)
+    End Sub
+
+    Private Shared Function Text(read As Func(Of iQM.Form1, String)) As String
+        Return ProgramHost.OnUi(Function() read(ProgramHost.Form))
+    End Function
+
+    ''' <summary>
+    ''' One program start for the whole polling job: under Mono a second program polling in the
+    ''' same test process shares the program's Shared call tables with the first one.
+    ''' </summary>
+    <Fact>
+    Public Sub TwoCallsGiveTheQueueFiguresAndTheLicenceNeverGrants()
+        ' Call 1 waits 9 s and is answered by Alice; call 2 hangs up after 5 s while call 1 waits.
+        StartBoth(18050, "pbxpw",
+            "call at=2 from=0301111 queue=Queue1 wait=9 answer=Alice talk=3" & vbLf &
+            "call at=3 from=0302222 queue=Queue1 wait=5" & vbLf)
+        Assert.True(ProgramHost.WaitFor(Function() ProgramHost.Form.CW01.Text = "02", 30), "two calls waiting")
+        Assert.True(ProgramHost.WaitFor(Function() ProgramHost.Form.CA01.Text = "01", 15), "abandoned shown while call 1 still waits")
+        Assert.Equal("01", Text(Function(f) f.CW01.Text))
+        Assert.True(ProgramHost.WaitFor(Function() ProgramHost.Form.CW01.Text = "00", 15), "queue empty after the answer")
+        Assert.Equal("000002", Text(Function(f) f.AH01TC.Text))
+        Assert.Equal("00001", Text(Function(f) f.AH01TA.Text))
+        Assert.Equal("50", Text(Function(f) f.AH01AA.Text))
+        Assert.DoesNotContain(" 91", ProgramHost.EventLog())
+        ' The licence is asked for on the periodic reconnect; the stand-in never grants it.
+        Assert.True(ProgramHost.WaitFor(Function() ProgramHost.Form.TCPerror.Text = "iQM DEMO-MODE", 20), "DEMO mode shown")
+        Assert.True(Text(Function(f) f.Achtung.Visible.ToString()) = "True")
+    End Sub
+
+    <Fact>
+    Public Sub AWrongPasswordIsRefused()
+        StartBoth(18051, "wrong", "")
+        Assert.True(ProgramHost.WaitFor(Function() ProgramHost.EventLog().Contains("<in read out SOAP user"), 20), "the failed login is logged")
+        Assert.DoesNotContain("running session", Text(Function(f) f.TCPid.Text))
+    End Sub
+
+End Class
