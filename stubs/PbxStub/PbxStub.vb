@@ -4,7 +4,8 @@
 ' the program calls. Users and timed queue calls come from a scenario file (see
 ' example-scenario.txt); each Poll returns what changed since the previous Poll of its session.
 ' License never grants. Credentials are checked (HTTP Basic after a 401 challenge).
-' Run: mono stubs/PbxStub/bin/Debug/net48/PbxStub.exe <scenario file> <port>
+' Run: mono stubs/PbxStub/bin/Debug/net48/PbxStub.exe <scenario file> [<address>:]<port>
+' (an address other than 127.0.0.1 only inside a network namespace of its own, for the standby PBX check)
 Imports System.Net
 Imports System.Text
 Imports System.Xml
@@ -72,15 +73,15 @@ Imports System.Xml
         Private nextId As Integer = 100
         Private ReadOnly lk As New Object
 
-        Public Sub Start(scenarioPath As String, port As Integer)
+        Public Sub Start(scenarioPath As String, port As Integer, Optional host As String = "127.0.0.1")
             Load(File.ReadAllLines(scenarioPath))
             listener = New HttpListener()
-            listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
+            listener.Prefixes.Add("http://" & host & ":" & port & "/")
             listener.Start()
             Dim t As New Thread(AddressOf Serve) With {.IsBackground = True}
             t.Start()
             clock = New Timer(Sub(o) Advance(), Nothing, 100, 100)
-            Say("PbxStub listening on http://127.0.0.1:" & port & "/PBX0/user.soap")
+            Say("PbxStub listening on http://" & host & ":" & port & "/PBX0/user.soap")
         End Sub
 
         Public Sub [Stop]()
@@ -464,11 +465,12 @@ Imports System.Xml
     Module Program
         Sub Main(args As String())
             If args.Length < 2 Then
-                Console.WriteLine("usage: PbxStub.exe <scenario file> <port>")
+                Console.WriteLine("usage: PbxStub.exe <scenario file> [<address>:]<port>")
                 Environment.Exit(2)
             End If
             Dim pbx As New PbxStub()
-            pbx.Start(args(0), CInt(args(1)))
+            Dim hp As String() = args(1).Split(":"c)
+            If hp.Length > 1 Then pbx.Start(args(0), CInt(hp(1)), hp(0)) Else pbx.Start(args(0), CInt(hp(0)))
             Thread.Sleep(Timeout.Infinite)
         End Sub
     End Module
