@@ -1,10 +1,8 @@
 Imports System.Net.Sockets
 Imports System.Reflection
-Imports System.Threading.Tasks
 
 ''' <summary>
-''' The program started once with the PBX stand-in in-process (a second message loop in one test
-''' process gets no Invoke under Mono, so ClientTests and AgentsTests share this start).
+''' The program started once with the PBX stand-in in-process, for ClientTests and AgentsTests.
 ''' </summary>
 Public Class PbxProgram
     Implements IDisposable
@@ -25,10 +23,8 @@ Public Class PbxProgram
             "user cn=Bob e164=202 type=ep groups=Hotline:in",
             "user cn=Carol e164=203 type=ep groups=Hotline:out"})
         Pbx.Start(dir & "scenario.txt", 18520)
-        ' A program started before in this test process leaves a window thread beside which a
-        ' new one gets no Invoke under Mono: fail then instead of hanging.
-        Dim start As Task = Task.Run(Sub() ProgramHost.Start(dir))
-        Assert.True(start.Wait(90000), "the program did not start (an earlier start in this test process blocks it)")
+        MonoPump.Ensure()
+        ProgramHost.Start(dir)
         Assert.True(ProgramHost.WaitFor(Function() Val(ProgramHost.Form.AG02.Text) = 2, 30), "the agents logged in by the scenario are not shown")
     End Sub
 
