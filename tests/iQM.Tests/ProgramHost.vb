@@ -28,6 +28,7 @@ Public Class ProgramHost
     ''' <summary>Starts the program on dataDir (the folder iQM_Logdir.txt names) and waits until its Load has run.</summary>
     Public Shared Function Start(dataDir As String) As iQM.Form1
         [Stop]()
+        MonoPump.Ensure()
         ProgramHost.DataDir = dataDir
         Directory.SetCurrentDirectory(dataDir)
         File.WriteAllText(dataDir & "iQM_Logdir.txt", dataDir & vbLf)
