@@ -60,15 +60,13 @@ Public Class ProgramHost
     ''' <summary>Runs code on the window's thread; an exception there fails the test.</summary>
     Public Shared Sub OnUi(action As Action)
         Dim failure As Exception = Nothing
-        ' Through the window itself: Mono's WindowsFormsSynchronizationContext sends to the first
-        ' window thread of the process, which has ended after a Stop.
-        Form.Invoke(New MethodInvoker(Sub()
-                                          Try
-                                              action()
-                                          Catch ex As Exception
-                                              failure = ex
-                                          End Try
-                                      End Sub))
+        Ui.Send(Sub()
+                    Try
+                        action()
+                    Catch ex As Exception
+                        failure = ex
+                    End Try
+                End Sub, Nothing)
         If failure IsNot Nothing Then Throw New Exception("on the window's thread: " & failure.Message, failure)
     End Sub
 
