@@ -1,6 +1,21 @@
 Imports System.Windows.Forms
+Imports Xunit.Abstractions
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+<Assembly: TestCollectionOrderer("iQM.Tests.PbxProgramFirst", "iQM.Tests")>
+
+''' <summary>
+''' The program keeps call and agent tables in Shared fields (myPBX.Handl, WQLa, Form1.AgentINI),
+''' which a later start in the same test process inherits: the long-running program of the client
+''' and agents tests starts first.
+''' </summary>
+Public Class PbxProgramFirst
+    Implements ITestCollectionOrderer
+
+    Public Function OrderTestCollections(testCollections As IEnumerable(Of ITestCollection)) As IEnumerable(Of ITestCollection) Implements ITestCollectionOrderer.OrderTestCollections
+        Return testCollections.OrderBy(Function(c) If(c.DisplayName = "PbxProgram", 0, 1)).ToList()
+    End Function
+End Class
 
 ''' <summary>
 ''' Starts the program's main window as My.Application does (My.Forms.Form1, on a UI thread of its
