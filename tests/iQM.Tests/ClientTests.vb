@@ -24,7 +24,8 @@ Public Class PbxProgram
             "user cn=Carol e164=203 type=ep groups=Hotline:out"})
         Pbx.Start(dir & "scenario.txt", 18520)
         ProgramHost.Start(dir)
-        Assert.True(ProgramHost.WaitFor(Function() Val(ProgramHost.Form.AG02.Text) = 2, 30), "the agents logged in by the scenario are not shown")
+        Dim ok As Boolean = ProgramHost.WaitFor(Function() Val(ProgramHost.Form.AG02.Text) = 2, 30)
+        Assert.True(ok, "the agents logged in by the scenario are not shown " & ProgramHost.OnUi(Function() ProgramHost.Form.AG01.Text & "/" & ProgramHost.Form.AG02.Text & "/" & ProgramHost.Form.AG03.Text & "/" & ProgramHost.Form.pollActive & "/" & ProgramHost.Form.AgentCNT))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

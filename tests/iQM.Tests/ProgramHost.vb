@@ -31,6 +31,7 @@ Public Class ProgramHost
     ''' the first window thread of the process, which has ended after a Stop.
     ''' </summary>
     Private Shared UiControl As Control
+    Private Shared started As Boolean
 
     ''' <summary>A new, empty data folder with an iQM_Setup.xml made of the given elements.</summary>
     Public Shared Function NewDataDir(setupElements As String) As String
@@ -43,7 +44,9 @@ Public Class ProgramHost
     ''' <summary>Starts the program on dataDir (the folder iQM_Logdir.txt names) and waits until its Load has run.</summary>
     Public Shared Function Start(dataDir As String) As iQM.Form1
         [Stop]()
-        MonoPump.Ensure()
+        ' A later start in the process needs Mono's context pump (MonoPump); the first runs without it.
+        If started Then MonoPump.Ensure()
+        started = True
         ProgramHost.DataDir = dataDir
         Directory.SetCurrentDirectory(dataDir)
         File.WriteAllText(dataDir & "iQM_Logdir.txt", dataDir & vbLf)
