@@ -498,7 +498,7 @@ Partial Public Class Form1
 #End Region
 
 #Region "Setup"
-    Private Sub Csetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Csetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Csetup.Click
         On Error Resume Next
         If setup.Visible = False Then
             LoadConfig()

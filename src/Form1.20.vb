@@ -512,7 +512,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub MaxMin_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MaxMin_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MaxMin.Click
         On Error Resume Next
         ' Tag 0 means the full view; the tag is saved as the view MinMax attribute.
         If Val(MaxMin.Tag) = 0 Then

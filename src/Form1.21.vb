@@ -257,7 +257,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub PictureBox1_Click(sender As System.Object, e As System.EventArgs) 'INFO-blende
+    Private Sub PictureBox1_Click(sender As System.Object, e As System.EventArgs) Handles PictureBox1.Click 'INFO-blende
         On Error Resume Next
         Dim buttons As MsgBoxResult
         Dim help As String
