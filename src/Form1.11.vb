@@ -243,8 +243,8 @@ Partial Public Class Form1
         LinkCheck.Enabled = False
         MasterTimer.Enabled = False
         BKGTimer.Enabled = False
-        ' start
-        setup.Visible = False
+        ' start (without a PBX address LoadFinishing has shown setup: it stays open)
+        If setup.PBXtcpip.Text <> "" Then setup.Visible = False
         Me.UseWaitCursor = True
         'Startzeit in Anmeldung melden
         ErrorLog(CStr(Now) & " Event: Application start: iQM Version" + Version + " " + Build)

@@ -9,8 +9,12 @@ Imports System.Windows.Forms
 Public Class ProgramHost
     Public Shared Form As iQM.Form1
     Public Shared DataDir As String
-    ''' <summary>The window thread's context: My.Forms is per thread, so the program's forms are reached there only.</summary>
-    Private Shared Ui As SynchronizationContext
+    ''' <summary>
+    ''' A control of the window's thread, through which code runs there: My.Forms is per thread, so the program's
+    ''' forms are reached there only. (Mono's WindowsFormsSynchronizationContext sends to the first
+    ''' UI thread of the process, which is gone after a Stop.)
+    ''' </summary>
+    Private Shared Ui As Control
 
     ''' <summary>A new, empty data folder with an iQM_Setup.xml made of the given elements.</summary>
     Public Shared Function NewDataDir(setupElements As String) As String
@@ -30,7 +34,8 @@ Public Class ProgramHost
         Dim uiThread As New Thread(Sub()
                                        Form = iQM.My.MyProject.Forms.Form1
                                        AddHandler Form.Load, Sub()
-                                                                 Ui = SynchronizationContext.Current
+                                                                 Ui = New Control()
+                                                                 Ui.CreateControl()
                                                                  ready.Set()
                                                              End Sub
                                        Application.Run(Form)
@@ -60,13 +65,13 @@ Public Class ProgramHost
     ''' <summary>Runs code on the window's thread; an exception there fails the test.</summary>
     Public Shared Sub OnUi(action As Action)
         Dim failure As Exception = Nothing
-        Ui.Send(Sub()
-                    Try
-                        action()
-                    Catch ex As Exception
-                        failure = ex
-                    End Try
-                End Sub, Nothing)
+        Ui.Invoke(New Action(Sub()
+                                 Try
+                                     action()
+                                 Catch ex As Exception
+                                     failure = ex
+                                 End Try
+                             End Sub))
         If failure IsNot Nothing Then Throw New Exception("on the window's thread: " & failure.Message, failure)
     End Sub
 
