@@ -243,8 +243,8 @@ Partial Public Class Form1
         LinkCheck.Enabled = False
         MasterTimer.Enabled = False
         BKGTimer.Enabled = False
-        ' start
-        setup.Visible = False
+        ' start (without a PBX address LoadFinishing has shown setup: it stays open)
+        If setup.PBXtcpip.Text <> "" Then setup.Visible = False
         Me.UseWaitCursor = True
         'Startzeit in Anmeldung melden
         ErrorLog(CStr(Now) & " Event: Application start: iQM Version" + Version + " " + Build)
@@ -498,7 +498,7 @@ Partial Public Class Form1
 #End Region
 
 #Region "Setup"
-    Private Sub Csetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Csetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Csetup.Click
         On Error Resume Next
         If setup.Visible = False Then
             LoadConfig()

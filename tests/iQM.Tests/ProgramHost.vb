@@ -24,11 +24,10 @@ End Class
 Public Class ProgramHost
     Public Shared Form As iQM.Form1
     Public Shared DataDir As String
-    ''' <summary>The window thread's context: My.Forms is per thread, so the program's forms are reached there only.</summary>
-    Private Shared Ui As SynchronizationContext
     ''' <summary>
-    ''' A control made on the window thread of this start: Mono's synchronization context sends to
-    ''' the first window thread of the process, which has ended after a Stop.
+    ''' A control made on the window thread of this start, through which code runs there (My.Forms is
+    ''' per thread). Mono's synchronization context sends to the first window thread of the process,
+    ''' which has ended after a Stop.
     ''' </summary>
     Private Shared UiControl As Control
     Private Shared started As Boolean
@@ -54,7 +53,6 @@ Public Class ProgramHost
         Dim uiThread As New Thread(Sub()
                                        Form = iQM.My.MyProject.Forms.Form1
                                        AddHandler Form.Load, Sub()
-                                                                 Ui = SynchronizationContext.Current
                                                                  UiControl = New Control()
                                                                  UiControl.Handle.ToString()
                                                                  ready.Set()
