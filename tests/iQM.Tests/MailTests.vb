@@ -37,13 +37,13 @@ Public Class MailTests
     Private Const ViaSmtp As String = "emailAccount=""supervisor@example.org"" emailServer=""127.0.0.1"" mailPort=""18226"" emailDomain=""example.org"" iQM_ID=""Sales"""
 
     <Fact>
-    Public Sub MailButtonSendsTheHourBySmtp()
+    Public Sub HourChangeMailsTheHourBySmtp()
         Sink = New SmtpSink(SmtpPort)
-        Dim f As iQM.Form1 = StartWith(ViaSmtp)
+        Dim f As iQM.Form1 = StartWith(ViaSmtp & " emailhour=""ON""")
+        ' The background timer saves and mails the hour, then sends what is queued.
         Dim title As String = ProgramHost.OnUi(Function()
                                                    f.AH01TC.Text = "000017"
-                                                   f.LstHour.PerformClick()
-                                                   f.SendEmails()
+                                                   f.AH01.Tag = (DateTime.Now.Hour + 23) Mod 24
                                                    Return f.AH03.Text
                                                End Function)
         Assert.True(Sink.WaitFor(1), "no mail arrived")
@@ -52,7 +52,7 @@ Public Class MailTests
         Assert.Contains("To: supervisor@example.org", mail)
         Assert.Contains("Subject: " & title, mail)
         Assert.Matches("calls +" & vbTab & "000017", mail)
-        Assert.Equal(0, ProgramHost.OnUi(Function() CInt(Val(f.emailBuffer(0, 0)))))
+        Assert.True(ProgramHost.WaitFor(Function() CInt(Val(f.emailBuffer(0, 0))) = 0), "the mail stays queued")
     End Sub
 
     <Fact>
