@@ -256,13 +256,10 @@ Partial Public Class myPBX
                     Next
                 Next
             Catch cps As Exception
-
-                startPolling()
-
             End Try
 
 
-            ' Polling is re-armed at the end of the supervisor path.
+            ' Polling is re-armed at the end of the supervisor path, once also after an error.
             startPolling()
 
             Exit Sub

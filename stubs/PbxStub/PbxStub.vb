@@ -195,8 +195,8 @@ Imports System.Xml
                     End If
                     If c.Phase >= 1 AndAlso c.Phase <= 2 AndAlso t >= c.At + c.Wait Then
                         If a Is Nothing Then
-                            ' Nobody answers: the caller hangs up.
-                            Change(c.QLeg, c.QLeg.State, False)
+                            ' Nobody answers: the caller hangs up (low bits 7: ended).
+                            Change(c.QLeg, 135, False)
                             c.Phase = 4
                             Say("call " & c.QLeg.Id & " abandoned")
                         Else
@@ -208,7 +208,7 @@ Imports System.Xml
                         End If
                     End If
                     If c.Phase = 3 AndAlso t >= c.At + c.Wait + c.Talk Then
-                        Change(c.QLeg, 133, False)
+                        Change(c.QLeg, 135, False)
                         Change(c.ALeg, 7, False)
                         a.Channel = 0 : Touch(a)
                         c.Phase = 4
@@ -412,9 +412,10 @@ Imports System.Xml
 
         Private Function AdminXml(u As StubUser) As String
             Dim sb As New StringBuilder()
-            sb.Append("<user cn=""" & Esc(u.Cn) & """ e164=""" & Esc(u.E164) & """ h323=""" & Esc(u.Cn) & """ type=""" & Esc(u.Type) & """ guid=""" & u.Guid & """ op-conn=""true""")
+            ' The attribute order of PBX.md: primary-grp before guid (the program reads its value up to the next space).
+            sb.Append("<user cn=""" & Esc(u.Cn) & """ e164=""" & Esc(u.E164) & """ h323=""" & Esc(u.Cn) & """ type=""" & Esc(u.Type) & """")
             If u.Primary <> "" Then sb.Append(" primary-grp=""" & Esc(u.Primary) & """")
-            sb.Append(">")
+            sb.Append(" guid=""" & u.Guid & """ op-conn=""true"">")
             For Each g In u.Groups
                 sb.Append("<grp name=""" & Esc(g.Name) & """")
                 If g.Mode <> "" Then sb.Append(" mode=""" & g.Mode & """")
@@ -451,7 +452,10 @@ Imports System.Xml
             Dim gs = u.Groups.Where(Function(g) allGroups OrElse g.Dyn <> "out").Select(Function(g) S("group", g.Name) & B("active", g.Dyn <> "out"))
             Dim x As String = S("guid", u.Guid) & B("active", True) & I("state", If(u.Registered, 1, 0)) & I("channel", u.Channel) & I("alert", u.Alert) &
                 S("cn", u.Cn) & S("dn", u.Cn) & S("type", u.Type) & S("e164", u.E164) & S("h323", u.Cn) & B("h323email", False)
-            If u.Presence <> "" Then x &= "<presence xsi:type=""tns:Presence""><status xsi:type=""tns:PresenceStatus"">" & u.Presence & "</status>" & S("note", "") & "</presence>"
+            ' Every monitored user has a presence: open and no activity while available.
+            x &= "<presence xsi:type=""tns:Presence""><status xsi:type=""tns:PresenceStatus"">" & If(u.Presence <> "", u.Presence, "open") & "</status>"
+            If u.Presence <> "" Then x &= "<activity xsi:type=""tns:PresenceActivity"">" & u.Activity & "</activity>"
+            x &= S("note", "") & "</presence>"
             Return x & Arr("groups", "Group", gs) & Arr("info", "Info", {})
         End Function
 

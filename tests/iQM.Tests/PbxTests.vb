@@ -13,12 +13,14 @@ Public Class PbxTests
     End Sub
 
     ''' <summary>Starts the stand-in on port with the given call lines and the program on it with password pw.</summary>
-    Private Sub StartBoth(port As Integer, pw As String, calls As String)
+    Private Sub StartBoth(port As Integer, pw As String, calls As String, Optional supervisor As Boolean = False)
         Dim dir As String = ProgramHost.NewDataDir(
-            "<COMMUNICATION Ip_Address=""127.0.0.1:" & port & """ Admin_User=""admin"" Admin_PW=""" & pw & """ ServerPort=""0"" HTTPS=""OFF"" />" & vbLf &
+            "<COMMUNICATION Ip_Address=""127.0.0.1:" & port & """ Admin_User=""admin"" Admin_PW=""" & pw & """ ServerPort=""0"" HTTPS=""OFF""" & If(supervisor, " Supervisor_CheckBox=""ON""", "") & " />" & vbLf &
             "<SOAP SOAP_user=""SOAP"" />" & vbLf &
             "<QUEUE Queue_Name=""Queue1"" MinDuration=""3"" />" & vbLf &
-            "<LAYOUT MonitorLabel=""Hotline"" Language=""English"" />")
+            "<LAYOUT MonitorLabel=""Hotline"" Language=""English""" & If(supervisor, " _1QueueName=""Queue1""", "") & " />")
+        ' A supervisor loads its agents from the agent list.
+        If supervisor Then File.WriteAllLines(dir & "iQMagentlist.txt", {"Alice", "Bob"})
         File.WriteAllText(dir & "scenario.txt",
             "login admin pbxpw" & vbLf &
             "user cn=SOAP type=ep groups=Hotline" & vbLf &
@@ -55,6 +57,21 @@ Public Class PbxTests
         ' The licence is asked for on the periodic reconnect; the stand-in never grants it.
         Assert.True(ProgramHost.WaitFor(Function() ProgramHost.Form.TCPerror.Text = "iQM DEMO-MODE", 20), "DEMO mode shown")
         Assert.True(Text(Function(f) f.Achtung.Visible.ToString()) = "True")
+    End Sub
+
+    <Fact>
+    Public Sub SupervisorCountsTheQueueCallsAndTheAgentsGroups()
+        StartBoth(18052, "pbxpw",
+            "call at=2 from=0301111 queue=Queue1 wait=4 answer=Alice talk=2" & vbLf &
+            "call at=3 from=0302222 queue=Queue1 wait=2" & vbLf &
+            "call at=8 from=0303333 queue=Queue1 wait=1 answer=Bob talk=1" & vbLf, True)
+        ' Received and answered calls of supervisor queue 1, and no call left waiting.
+        Assert.True(ProgramHost.WaitFor(Function() ProgramHost.Form.Q_list_Cnt(0, 0) = 3 And ProgramHost.Form.Q_list_Cnt(0, 1) = 2, 30),
+                    "queue counts " & ProgramHost.OnUi(Function() ProgramHost.Form.Q_list_Cnt(0, 0) & "/" & ProgramHost.Form.Q_list_Cnt(0, 1)))
+        Assert.True(ProgramHost.WaitFor(Function() ProgramHost.Form.SupCalls(0) = 0, 15), "a call still waits")
+        ' Alice is logged in to the queue's group, Bob out (the calls they take report them once more).
+        Dim agents As Func(Of String) = Function() Text(Function(f) f.Agent(1, 1) & " " & f.Agent(1, 21) & "|" & f.Agent(2, 1) & " " & f.Agent(2, 21))
+        Assert.True(ProgramHost.WaitFor(Function() agents() = "Alice IN|Bob OU", 15), agents())
     End Sub
 
     <Fact>
