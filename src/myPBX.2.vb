@@ -485,7 +485,7 @@ Partial Public Class myPBX
                                                     ' first "/>" and logged that way. With myDBGon it
                                                     ' keeps up to 2000 characters.
                                                     tempptr = InStr(GroupString, "/>")
-                                                    If tempptr > 0 Then GroupString = Mid(GroupString, 1, tempptr)
+                                                    If tempptr > 0 Then GroupString = Mid(GroupString, 1, tempptr + 1)
                                                 End If
 
 

@@ -21,7 +21,7 @@ Public Class PbxProgram
             "user cn=Queue1 e164=100 type=waiting primary=Hotline groups=Hotline:active",
             "user cn=Alice e164=201 type=ep groups=Hotline:in",
             "user cn=Bob e164=202 type=ep groups=Hotline:in",
-            "user cn=Carol e164=203 type=ep groups=Hotline:out"})
+            "user cn=Carol e164=203 type=ep groups=Hotline:out presence=open:lunch"})
         Pbx.Start(dir & "scenario.txt", 18520)
         ProgramHost.Start(dir)
         Dim ok As Boolean = ProgramHost.WaitFor(Function() Val(ProgramHost.Form.AG02.Text) = 2, 30)
@@ -84,6 +84,8 @@ Public Class ClientTests
             Dim agents = c.ReadUntil("iQM:43")
             Assert.Equal(3, agents.Where(Function(l) l.StartsWith("iQM:41")).Count())
             Assert.Contains(agents, Function(l) l.StartsWith("iQM:41") And l.Contains(";201;Alice;"))
+            ' Carol's presence activity, as the PBX's Admin show has it, with the time it began.
+            Assert.Contains(agents, Function(l) l.Contains(";203;Carol;") And l.Contains(";lunch ("))
         End Using
     End Sub
 
