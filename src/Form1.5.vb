@@ -210,6 +210,9 @@ Partial Public Class Form1
         If setup.AgentLog.Checked Then
             DumpStat.Visible = True
             DumpWQ.Visible = True
+            ' Shown after the start, Mono keeps them below the pictures PictureBox2 / PictureBox5 at their place.
+            DumpStat.BringToFront()
+            DumpWQ.BringToFront()
         Else
             DumpStat.Visible = False
             DumpWQ.Visible = False
