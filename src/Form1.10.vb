@@ -27,6 +27,10 @@ Partial Public Class Form1
         'read the parameter file
         On Error Resume Next
         Dim Parreader As Xml.XmlReader
+        ' Mono keeps the labels time / calls / aban. above the threshold boxes that they overlap.
+        For Each Feld As Control In New Control() {THWWSet, THWAset, THWCSet, THCASet, THAWSet, THAASet}
+            Feld.BringToFront()
+        Next
         ' The path is built by plain concatenation, so Pfad must end with a directory separator.
         If My.Computer.FileSystem.FileExists(Pfad & "iQMParameter.xml") Then
             ' With XmlResolver = Nothing the reader does not fetch external DTDs or entities named
