@@ -2,8 +2,8 @@ Imports System.IO
 Imports System.Net.Sockets
 
 ''' <summary>
-''' One agent or wallboard client on the TCP port: its stream, a reader and a writer on it, and the
-''' nick the client logged on with.
+''' One agent or wallboard client on the TCP port: its stream, a reader and a writer on it, and its
+''' nick (the client's address).
 ''' </summary>
 Public Class Connection
     Public stream As NetworkStream

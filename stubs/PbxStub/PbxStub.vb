@@ -93,12 +93,6 @@ Imports System.Xml
             listener = Nothing
         End Sub
 
-        Public Function User(cn As String) As StubUser
-            SyncLock lk
-                Return Users.FirstOrDefault(Function(u) u.Cn = cn)
-            End SyncLock
-        End Function
-
         Private Sub Say(line As String)
             Console.WriteLine(DateTime.Now.ToString("HH:mm:ss") & " " & line)
         End Sub
@@ -401,8 +395,7 @@ Imports System.Xml
                         If sg IsNot Nothing AndAlso g.HasAttribute("dyn") AndAlso sg.Dyn <> g.GetAttribute("dyn") Then
                             sg.Dyn = g.GetAttribute("dyn")
                             Touch(u)
-                            Recorded.Add("Admin " & u.Cn & " group " & sg.Name & " dyn=" & sg.Dyn)
-                            Say("Admin " & u.Cn & " group " & sg.Name & " dyn=" & sg.Dyn)
+                            Record("Admin " & u.Cn & " group " & sg.Name & " dyn=" & sg.Dyn)
                         End If
                     Next
                 Next
