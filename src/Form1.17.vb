@@ -343,7 +343,7 @@ Partial Public Class Form1
             PrintLine(66, ActualRec)
             FileClose(66)
             If setup.emailH.Checked = True Then
-                HourEmail()
+                HourEmail("AH01")
             End If
 
         Catch ex As Exception

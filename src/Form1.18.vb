@@ -4,12 +4,13 @@ Imports System.IO
 Partial Public Class Form1
     Inherits Form
 
-    Private Sub HourEmail()
-        ' email Hour May not yet work
+    ''' <summary>Mails the figures of the panel von ("AH01" actual hour at the hour end, "AH03" last hour from its Mail button) under the "last hour" title.</summary>
+    Private Sub HourEmail(ByVal von As String)
         '#############################################################################################################
         ' Agent part
         '#############################################################################################################
         Dim vorlauftext As String
+        Dim Feld = Function(name As String) Controls.Find(von & name, True)(0).Text
         Try
 
             vorlauftext = ""
@@ -23,20 +24,20 @@ Partial Public Class Form1
             'setting vars and making formatting
             ActualRec = Mid(Label75.Text & Space(14), 1, 14) & vbTab & Now & vbCrLf & vorlauftext
             ' Total waiting time is built as days.hours:minutes:seconds from four separate fields.
-            ActualRec = ActualRec & Mid(Label_WT.Text & Space(14), 1, 14) & vbTab & AH01TWD.Text & "." & AH01TWH.Text & ":" & AH01TWM.Text & ":" & AH01TWS.Text & vbCrLf & vorlauftext
-            ActualRec = ActualRec & Mid(Label_Peak.Text & Space(14), 1, 14) & vbTab & AH01PWM.Text & ":" & AH01PWS.Text & vbCrLf & vorlauftext
-            ActualRec = ActualRec & Mid(Label_average.Text & Space(14), 1, 14) & vbTab & AH01AWM.Text & ":" & AH01AWS.Text & vbCrLf & vorlauftext
+            ActualRec = ActualRec & Mid(Label_WT.Text & Space(14), 1, 14) & vbTab & Feld("TWD") & "." & Feld("TWH") & ":" & Feld("TWM") & ":" & Feld("TWS") & vbCrLf & vorlauftext
+            ActualRec = ActualRec & Mid(Label_Peak.Text & Space(14), 1, 14) & vbTab & Feld("PWM") & ":" & Feld("PWS") & vbCrLf & vorlauftext
+            ActualRec = ActualRec & Mid(Label_average.Text & Space(14), 1, 14) & vbTab & Feld("AWM") & ":" & Feld("AWS") & vbCrLf & vorlauftext
 
-            ActualRec = ActualRec & Mid(Label_calls.Text & Space(14), 1, 14) & vbTab & AH01TC.Text & vbCrLf & vorlauftext
-            ActualRec = ActualRec & Mid(Label_Peak.Text & Space(14), 1, 14) & vbTab & AH01PC.Text & vbCrLf & vorlauftext
-            ActualRec = ActualRec & Mid(Label_average.Text & Space(14), 1, 14) & vbTab & AH01AC.Text & vbCrLf & vorlauftext
+            ActualRec = ActualRec & Mid(Label_calls.Text & Space(14), 1, 14) & vbTab & Feld("TC") & vbCrLf & vorlauftext
+            ActualRec = ActualRec & Mid(Label_Peak.Text & Space(14), 1, 14) & vbTab & Feld("PC") & vbCrLf & vorlauftext
+            ActualRec = ActualRec & Mid(Label_average.Text & Space(14), 1, 14) & vbTab & Feld("AC") & vbCrLf & vorlauftext
 
-            ActualRec = ActualRec & Mid(Label_aban.Text & Space(14), 1, 14) & vbTab & AH01TA.Text & vbCrLf & vorlauftext
-            ActualRec = ActualRec & Mid(Label_Peak.Text & Space(14), 1, 14) & vbTab & AH01PA.Text & vbCrLf & vorlauftext
-            ActualRec = ActualRec & Mid(Label_average.Text & Space(14), 1, 14) & vbTab & AH01AA.Text & " %" & vbCrLf & vorlauftext
+            ActualRec = ActualRec & Mid(Label_aban.Text & Space(14), 1, 14) & vbTab & Feld("TA") & vbCrLf & vorlauftext
+            ActualRec = ActualRec & Mid(Label_Peak.Text & Space(14), 1, 14) & vbTab & Feld("PA") & vbCrLf & vorlauftext
+            ActualRec = ActualRec & Mid(Label_average.Text & Space(14), 1, 14) & vbTab & Feld("AA") & " %" & vbCrLf & vorlauftext
             ' This second average line reuses the average label but carries the agent waiting
             ' time, not a percentage.
-            ActualRec = ActualRec & Mid(Label_average.Text & Space(14), 1, 14) & vbTab & AH01AAM.Text & ":" & AH01AAS.Text & vbCrLf & vorlauftext 'WT Agent average
+            ActualRec = ActualRec & Mid(Label_average.Text & Space(14), 1, 14) & vbTab & Feld("AAM") & ":" & Feld("AAS") & vbCrLf & vorlauftext 'WT Agent average
 
             eMail(AH03.Text, ActualRec)
         Catch ex As Exception

@@ -33,7 +33,7 @@ Partial Public Class Form1
                 M15AO.Text = "0000"
                 M15AL.Text = "00"
             End If
-            ' AH01.Tag holds the hour of "actual hour"; HourEmail (in SaveHour) mails AH01 before the move.
+            ' AH01.Tag holds the hour of "actual hour"; HourEmail("AH01") (in SaveHour) mails it before the move.
             If Val(AH01.Tag) <> Now.Hour Then
                 My15send()
                 SaveHour()
@@ -52,7 +52,8 @@ Partial Public Class Form1
                 If InStr(AH08.Text, "= ") > 0 Then AH08.Text = Mid(AH08.Text, 1, InStr(AH08.Text, "= ") - 1) & "= " & Str(Now.Month) & "." & Now.Year.ToString
             End If
             If Outbound Then CheckOutboundFiles()
-            If CFok And Not RRinIVR Then CFreadFiles()
+            ' As in CFstatus, the web folder is left alone while its address is only "http://" (outbound only).
+            If CFok And Not RRinIVR And NetzwerkPfad <> "http://" Then CFreadFiles()
             SendEmails()
             ' The names of the waiting callers are read from the myPBX page once a minute.
             If LdapQ Then

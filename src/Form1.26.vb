@@ -76,7 +76,7 @@ Partial Public Class Form1
 #End Region
 
     Private Sub LstHour_Click(sender As Object, e As EventArgs) Handles LstHour.Click
-        HourEmail()
+        HourEmail("AH03")
     End Sub
 
     Private Sub DumpStat_Click(sender As Object, e As EventArgs) Handles DumpStat.Click

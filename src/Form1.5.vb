@@ -103,8 +103,11 @@ Partial Public Class Form1
             Csetup.PerformClick() ' setup_click the setup window 
             Me.Hide()
             ' Setup-only mode: this waits until NurSetup is cleared, then ends the process without
-            ' running the rest of start-up.
+            ' running the rest of start-up. With a setup password the click only shows the password
+            ' box on this window, so the window shows until setup is open (the hide and show also
+            ' map it under Mono, which leaves Me.Show in Load undone until Load returns).
             Do
+                Me.Visible = Not setup.Visible
                 Application.DoEvents()
             Loop While NurSetup
             Me.Dispose()

@@ -229,13 +229,15 @@ Partial Public Class myPBX
                                         Case 6
                                             If Form1.Q_list_Call(iii, qz, 0) Then
                                                 Form1.Q_list_Call(iii, qz, 0) = 0
-                                                Form1.SupCalls(iii) -= 1
+                                                ' An answered call (column 1 "1") already left the waiting count in Case 5.
+                                                If Form1.Q_list_Call(iii, qz, 1) = "0" Then Form1.SupCalls(iii) -= 1
                                                 If Form1.SupCalls(iii) < 0 Then Form1.SupCalls(iii) = 0
                                             End If
                                         Case 7
                                             If Form1.Q_list_Call(iii, qz, 0) Then
                                                 Form1.Q_list_Call(iii, qz, 0) = 0
-                                                Form1.SupCalls(iii) -= 1
+                                                ' An answered call (column 1 "1") already left the waiting count in Case 5.
+                                                If Form1.Q_list_Call(iii, qz, 1) = "0" Then Form1.SupCalls(iii) -= 1
                                                 If Form1.SupCalls(iii) < 0 Then Form1.SupCalls(iii) = 0
                                             End If
                                     End Select

@@ -11,4 +11,8 @@ export CF_ROOT CF_PORT CF_CONF
 mkdir -p "$CF_ROOT/www/callflow/DATA" "$CF_ROOT/lock"
 # Started as root, apache2 serves as www-data, which must be able to delete the files.
 chmod -R a+rwX "$CF_ROOT/www" "$CF_ROOT/lock"
+# www-data reads the password file at each request, so it gets a copy there too (the clone may be
+# in a folder it can't enter).
+cp "$CF_CONF/callflow.htdigest" "$CF_ROOT/callflow.htdigest"
+chmod a+r "$CF_ROOT/callflow.htdigest"
 exec apache2 -f "$CF_CONF/callflow.conf" -k "${3:-start}"

@@ -128,6 +128,15 @@ Public Class CallFlowTests
     End Sub
 
     <Fact>
+    Public Sub OutboundOnlyTicksReadTheCampaignAndLeaveTheWebFolderAlone()
+        Dim outb As String = StartWithOutboundFolder()
+        File.WriteAllText(outb & "Spring.csv", "0891234567;Kunde A" & vbCrLf)
+        ' The periodic work reads the campaign file; without IPAddr there is no web folder to list.
+        Assert.True(ProgramHost.WaitFor(Function() ProgramHost.Form.CFCNT.Text = "01"), "the campaign file was not read")
+        Assert.DoesNotContain("Error in loading Filelist", ProgramHost.EventLog())
+    End Sub
+
+    <Fact>
     Public Sub ClearCampEmptiesTheCallBackTable()
         Dim outb As String = StartWithOutboundFolder()
         File.WriteAllText(outb & "Spring.csv", "0891234567;Kunde A;Note" & vbCrLf)

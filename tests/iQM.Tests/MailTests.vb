@@ -104,8 +104,13 @@ Public Class MailTests
         Dim f As iQM.Form1 = StartWith("emailAccount=""supervisor@example.org""")
         Dim outbox As String = ProgramHost.DataDir & "Outlook"
         Environment.SetEnvironmentVariable("IQM_OUTLOOK", outbox)
+        ' The hour change moves "actual hour" into "last hour", whose Mail button mails what it shows.
+        ProgramHost.OnUi(Sub()
+                             f.AH01TC.Text = "000023"
+                             f.AH01.Tag = (DateTime.Now.Hour + 23) Mod 24
+                         End Sub)
+        Assert.True(ProgramHost.WaitFor(Function() f.AH03TC.Text = "000023"), "the hour was not moved")
         Dim title As String = ProgramHost.OnUi(Function()
-                                                   f.AH01TC.Text = "000023"
                                                    f.LstHour.PerformClick()
                                                    f.SendEmails()
                                                    Return f.AH03.Text

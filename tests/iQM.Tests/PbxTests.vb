@@ -62,9 +62,12 @@ Public Class PbxTests
     <Fact>
     Public Sub SupervisorCountsTheQueueCallsAndTheAgentsGroups()
         StartBoth(18052, "pbxpw",
-            "call at=2 from=0301111 queue=Queue1 wait=4 answer=Alice talk=2" & vbLf &
-            "call at=3 from=0302222 queue=Queue1 wait=2" & vbLf &
-            "call at=8 from=0303333 queue=Queue1 wait=1 answer=Bob talk=1" & vbLf, True)
+            "call at=2 from=0301111 queue=Queue1 wait=1 answer=Alice talk=1" & vbLf &
+            "call at=3 from=0302222 queue=Queue1 wait=10" & vbLf &
+            "call at=15 from=0303333 queue=Queue1 wait=1 answer=Bob talk=1" & vbLf, True)
+        ' Call 1 is answered and ends while call 2 waits on: call 2 stays in the waiting count (965).
+        Assert.True(ProgramHost.WaitFor(Function() ProgramHost.Form.Q_list_Cnt(0, 0) = 2 And ProgramHost.Form.Q_list_Cnt(0, 1) = 1, 30), "call 1 answered")
+        Assert.False(ProgramHost.WaitFor(Function() ProgramHost.Form.SupCalls(0) <> 1, 5), "call 2 left the waiting count before its end")
         ' Received and answered calls of supervisor queue 1, and no call left waiting.
         Assert.True(ProgramHost.WaitFor(Function() ProgramHost.Form.Q_list_Cnt(0, 0) = 3 And ProgramHost.Form.Q_list_Cnt(0, 1) = 2, 30),
                     "queue counts " & ProgramHost.OnUi(Function() ProgramHost.Form.Q_list_Cnt(0, 0) & "/" & ProgramHost.Form.Q_list_Cnt(0, 1)))

@@ -32,6 +32,10 @@ Public Class ProgramHost
     Private Shared UiControl As Control
     Private Shared started As Boolean
 
+    <Runtime.InteropServices.DllImport("libc")>
+    Private Shared Sub pthread_exit(value As IntPtr)
+    End Sub
+
     ''' <summary>A new, empty data folder with an iQM_Setup.xml made of the given elements.</summary>
     Public Shared Function NewDataDir(setupElements As String) As String
         Dim dir As String = Path.Combine(Path.GetTempPath(), "iqmtest_" & Guid.NewGuid().ToString("N")) & "/"
@@ -40,8 +44,12 @@ Public Class ProgramHost
         Return dir
     End Function
 
-    ''' <summary>Starts the program on dataDir (the folder iQM_Logdir.txt names) and waits until its Load has run.</summary>
-    Public Shared Function Start(dataDir As String) As iQM.Form1
+    ''' <summary>
+    ''' Starts the program on dataDir (the folder iQM_Logdir.txt names) and waits until its Load has
+    ''' run. setupOnly starts as the SETUP argument does (NurSetup): Load then waits for setup to
+    ''' close, and code runs on the messages its wait loop pumps.
+    ''' </summary>
+    Public Shared Function Start(dataDir As String, Optional setupOnly As Boolean = False) As iQM.Form1
         [Stop]()
         ' A later start in the process needs Mono's context pump (MonoPump); the first runs without it.
         If started Then MonoPump.Ensure()
@@ -57,6 +65,12 @@ Public Class ProgramHost
                                                                  UiControl.Handle.ToString()
                                                                  ready.Set()
                                                              End Sub
+                                       If setupOnly Then
+                                           iQM.Form1.NurSetup = True
+                                           UiControl = New Control()
+                                           UiControl.Handle.ToString()
+                                           ready.Set()
+                                       End If
                                        Application.Run(Form)
                                    End Sub)
         uiThread.SetApartmentState(ApartmentState.STA)
@@ -73,6 +87,22 @@ Public Class ProgramHost
     ''' </summary>
     Public Shared Sub [Stop]()
         If Form Is Nothing Then Return
+        If iQM.Form1.NurSetup Then
+            ' A SETUP start's wait loop ends the process when it ends, and Mono can't abort a thread
+            ' inside its On Error Resume Next (nor then end the test process): the window thread
+            ' ends where it stands, in a message of that loop.
+            Dim ended As New ManualResetEvent(False)
+            UiControl.BeginInvoke(New MethodInvoker(Sub()
+                                                        iQM.My.MyProject.Forms.setup.Hide()
+                                                        Form.Hide()
+                                                        ended.Set()
+                                                        pthread_exit(IntPtr.Zero)
+                                                    End Sub))
+            ended.WaitOne()
+            iQM.Form1.NurSetup = False
+            Form = Nothing
+            Return
+        End If
         OnUi(Sub()
                  iQM.My.MyProject.Forms.setup = Nothing
                  iQM.My.MyProject.Forms.Agents = Nothing

@@ -74,6 +74,21 @@ Public Class SetupTests
     End Sub
 
     <Fact>
+    Public Sub SetupStartShowsThePasswordBoxAndOpensSetupOnThePassword()
+        Dim dir As String = ProgramHost.NewDataDir(
+            "<COMMUNICATION Ip_Address=""" & NoPbx & """ ServerPort=""18302"" />" & vbLf &
+            "<LAYOUT Language=""English"" Password=""geheim"" />")
+        Dim f As iQM.Form1 = ProgramHost.Start(dir, setupOnly:=True)
+        Assert.True(ProgramHost.WaitFor(Function() f.Visible AndAlso f.EnterPW.Visible), "the password box is not shown")
+        ProgramHost.OnUi(Sub()
+                             f.EnterPW.Text = "geheim"
+                             f.Csetup.PerformClick()
+                         End Sub)
+        Assert.True(ProgramHost.OnUi(Function() iQM.My.MyProject.Forms.setup.Visible))
+        Assert.True(ProgramHost.WaitFor(Function() Not f.Visible), "the main window stays beside setup")
+    End Sub
+
+    <Fact>
     Public Sub ChosenLanguageTranslatesTheMainWindow()
         Dim dir As String = ProgramHost.NewDataDir(
             "<COMMUNICATION Ip_Address=""" & NoPbx & """ ServerPort=""18302"" />" & vbLf &
