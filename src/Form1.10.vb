@@ -25,7 +25,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub Param_Load()
         'read the parameter file
-        On Error Resume Next
+        On Error GoTo ParErr
         Dim Parreader As Xml.XmlReader
         ' Mono keeps the labels time / calls / aban. above the threshold boxes that they overlap.
         For Each Feld As Control In New Control() {THWWSet, THWAset, THWCSet, THCASet, THAWSet, THAASet}
@@ -242,7 +242,8 @@ Partial Public Class Form1
                                 ' Rows 0 to 3 of M15di are filled from HourlyQueue0 to
                                 ' HourlyQueue3, and attributes HQ0 to HQ13 go to columns 0 to 13.
                                 ' M15di must already be sized to at least (3, 13), or the
-                                ' assignments fail and are silently skipped.
+                                ' first assignment fails, the rest of the file is skipped and
+                                ' the error is logged.
                                 Case "HourlyQueue0"
                                     If .AttributeCount > 0 Then
                                         While .MoveToNextAttribute
@@ -402,9 +403,15 @@ Partial Public Class Form1
                 .Close()
             End With
         End If
+ParDone:
         ' This runs whether or not the file existed, so form width and queue data are always
         ' settled.
         FunkParFinishing()
+        Exit Sub
+ParErr:
+        ErrorLog(Now & " Error in Param Load " & Err.Number.ToString & " " & Err.Description)
+        If Parreader IsNot Nothing Then Parreader.Close()
+        Resume ParDone
     End Sub
     ''' <summary>
     ''' Applies the form width and decides whether the restored quarter-hour figures belong to the
