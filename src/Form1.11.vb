@@ -29,6 +29,7 @@ Partial Public Class Form1
             Dim MyExcelObjekt = CreateObject("Excel.Application")
             FileOpen(99, Pfad + "iQM_Event_Log.txt", OpenMode.Append, OpenAccess.ReadWrite)
             PrintLine(99, CStr(Now) & "Create Excel Object o.k.")
+            FileClose(99)
             ErrorLog(CStr(Now) & "Try to load Excel Version")
             Dim savedCulture As CultureInfo = thisThread.CurrentCulture
             thisThread.CurrentCulture = New CultureInfo("en-US")
@@ -165,7 +166,7 @@ Partial Public Class Form1
             Dim iQMRootDirWQ As New DirectoryInfo(Pfad)
             Dim AllWQfiles() As FileInfo = iQMRootDirWQ.GetFiles(myFiles)
             Dim hfile As String
-            For ti As Integer = 1 To (AllWQfiles.Count - 1)
+            For ti As Integer = 0 To (AllWQfiles.Count - 1)
                 If Mid(AllWQfiles(ti).Name, 8, 1) = "_" Then
                     hfile = "iQM_WQ_" & CleariQMName & Mid(AllWQfiles(ti).Name, 8, 30)
                     Dim FileTest As Boolean

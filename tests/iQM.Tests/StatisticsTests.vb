@@ -124,6 +124,12 @@ Public Class StatisticsTests
     End Sub
 
     <Fact>
+    Public Sub StartCopiesAQueueFileOfTheOldNameToTheQueuesName()
+        Start(Sub(dir) File.WriteAllText(dir & "iQM_WQ__2020_01.csv", "DD;MM;hh;mm;x"))
+        Assert.True(File.Exists(ProgramHost.DataDir & "iQM_WQ_Queue1_2020_01.csv"))
+    End Sub
+
+    <Fact>
     Public Sub ResetSavesFromResetAndStartsItAgain()
         Dim f As iQM.Form1 = Start()
         ProgramHost.OnUi(Sub()
