@@ -159,6 +159,7 @@ Partial Public Class Form1
             Next nn
             My.Computer.FileSystem.DeleteFile(OutbFile)
         Catch
+            FileClose(44)
             Meldung("Error in Read far IVR Files " + Err.Number.ToString)
             ' Hands the file to DeleteIVRFile on the next pass.
             OutbPP = 2

@@ -137,6 +137,17 @@ Public Class CallFlowTests
     End Sub
 
     <Fact>
+    Public Sub FarEndIvrFileAfterAnEmptyOneBecomesCallBack()
+        Dim outb As String = StartWithOutboundFolder()
+        ' An empty far-end file can't be read and is deleted; the next one is still read.
+        File.WriteAllText(outb & "iQM_far_IVR0891111111", "")
+        Assert.True(ProgramHost.WaitFor(Function() Not File.Exists(outb & "iQM_far_IVR0891111111")), "the empty file was not deleted")
+        File.WriteAllText(outb & "iQM_far_IVR0892222222", "Meier" & vbCrLf)
+        Assert.True(ProgramHost.WaitFor(Function() ProgramHost.Form.CFCNT.Text = "01"), "the second file did not become a call-back")
+        Assert.Equal("0892222222", iQM.Form1.CFtable(1, 1))
+    End Sub
+
+    <Fact>
     Public Sub ClearCampEmptiesTheCallBackTable()
         Dim outb As String = StartWithOutboundFolder()
         File.WriteAllText(outb & "Spring.csv", "0891234567;Kunde A;Note" & vbCrLf)
