@@ -15,6 +15,7 @@ Partial Public Class Form1
         Dim position_Alt As Integer
         Dim k As Integer
         Dim m As String
+        Dim nr As String
 
         Try
             c_E = ""
@@ -67,7 +68,9 @@ Partial Public Class Form1
                 ' filled.
                 For k = 1 To myMax
                     If myPBX.WQLa(k, 0) <> "" Then
-                        If myPBX.WQLa(k, 0) = c_E Then
+                        nr = myPBX.WQLa(k, 0)
+                        If InStr(nr, Chr(172)) > 1 Then nr = Mid$(nr, 1, InStr(nr, Chr(172)) - 1)
+                        If nr = c_E Then
                             myPBX.WQLa(k, 2) = c
 
                         End If
