@@ -371,12 +371,13 @@ Partial Public Class Form1
         Dim mycount As Integer = 0
         Dim Errornumber As Integer = 0
         Dim Errordescription As String = ""
+        Dim xmlin As XmlTextReader = Nothing
 
         Try
             If Not My.Computer.FileSystem.FileExists(Pfad & "iQM_IVR_Buffer.xml") Then
                 Exit Sub
             End If
-            Dim xmlin As New XmlTextReader(Pfad & "iQM_IVR_Buffer.xml")
+            xmlin = New XmlTextReader(Pfad & "iQM_IVR_Buffer.xml")
             With xmlin
                 ' No external DTDs or entities are resolved while reading the buffer.
                 .XmlResolver = Nothing
@@ -445,6 +446,7 @@ Partial Public Class Form1
             My.Computer.FileSystem.DeleteFile(Pfad & "iQM_IVR_Buffer.xml")
         Catch ex As Exception
             ErrorLog(Now & " Error in loading IVR Data " & Err.Number.ToString & " Path=" & Pfad)
+            If xmlin IsNot Nothing Then xmlin.Close()
         End Try
     End Sub
 
