@@ -76,8 +76,9 @@ Partial Public Class Form1
                 For Each sFile As String In My.Computer.FileSystem.GetFiles(Pfad, _
                  FileIO.SearchOption.SearchTopLevelOnly, "iQM*.*")
                     inFile2 = My.Computer.FileSystem.GetName(sFile)
+                    Err.Clear()
                     My.Computer.FileSystem.CopyFile(sFile, Pfad + "\iQM\" + My.Computer.FileSystem.GetName(sFile))
-                    My.Computer.FileSystem.DeleteFile(sFile)
+                    If Err.Number = 0 Then My.Computer.FileSystem.DeleteFile(sFile)
                 Next
                 Pfad = Pfad + "iQM\"
             End If
@@ -236,10 +237,12 @@ Partial Public Class Form1
             Dim oAdapter As Object
             Dim connectionCount As Integer = 0
 
-            ' Each pass overwrites the value, so the first address of the last adapter returned is
-            ' kept.
+            ' Only the first adapter returned is used, and its first address is kept.
             For Each oAdapter In oAdapters
-                FirstLocalIP = oAdapter.IPAddress(0)
+                If isFirst Then
+                    FirstLocalIP = oAdapter.IPAddress(0)
+                    isFirst = False
+                End If
             Next
 
             If setup.IPadapterNr.Text = "" Then
