@@ -42,15 +42,15 @@ Partial Public Class Form1
         Do
             X1 = InStr(A1, "<data name=" & Chr(34))
             ' Skips past the 12 characters of <data name=" so the key starts at the first
-            ' character. Each cut keeps at most 50000 characters from there on.
-            A1 = Mid(A1, X1 + 12, 50000)
+            ' character. Each cut keeps everything from there on.
+            A1 = Mid(A1, X1 + 12)
 
             X1 = InStr(A1, Chr(34))
             Logout = Mid(A1, 1, X1 - 1)
 
             X1 = InStr(A1, "<value>")
             ' Skips the 7 characters of <value>.
-            A1 = Mid(A1, X1 + 7, 50000)
+            A1 = Mid(A1, X1 + 7)
 
             ' The value ends at the first "</", which is normally the closing </value> tag.
             X1 = InStr(A1, "</")
@@ -95,13 +95,13 @@ Partial Public Class Form1
         If A1 <> My.Resources.Resources_en Then
             Do
                 X1 = InStr(A1, "<data name=" & Chr(34))
-                A1 = Mid(A1, X1 + 12, 50000)
+                A1 = Mid(A1, X1 + 12)
 
                 X1 = InStr(A1, Chr(34))
                 Logout = Mid(A1, 1, X1 - 1)
 
                 X1 = InStr(A1, "<value>")
-                A1 = Mid(A1, X1 + 7, 50000)
+                A1 = Mid(A1, X1 + 7)
 
                 X1 = InStr(A1, "</")
                 A2 = Mid(A1, 1, X1 - 1)
