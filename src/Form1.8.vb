@@ -345,6 +345,7 @@ Partial Public Class Form1
                                                         setup.SendEachDay.Checked = True
                                                         SendeJedenTag = True
                                                     Else
+                                                        setup.SendEachDay.Checked = False
                                                         SendeJedenTag = False
                                                     End If
                                                 Case "THDSeconds"
