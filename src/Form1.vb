@@ -775,6 +775,6 @@ Partial Public Class Form1
     ''' A zero result means Windows refused the switch. It does this when the calling process is not
     ''' allowed to take the foreground.
     ''' </summary>
-    Public Declare Ansi Function SetForegroundWindow Lib "user32" Alias "SetForegroundWindow" (ByVal hWnd As IntPtr) As Long
+    Public Declare Ansi Function SetForegroundWindow Lib "user32" Alias "SetForegroundWindow" (ByVal hWnd As IntPtr) As Integer
 
 End Class
