@@ -39,13 +39,6 @@ Partial Public Class setup
 
     Private Sub CAS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CAS.Click
 
-        ' ReqReset is set by the change handlers below. The notice depends only on that flag and
-        ' appears before the save is attempted, so it shows even if the save then fails.
-        If ReqReset = True Then
-            MsgBox("Please start the application again to become changes effective!", MsgBoxStyle.Information, "Saved! Setup Note")
-            Form1.Vorsicht.Visible = True
-        End If
-
         If MyDBGon.Checked Then
             myPBX.myDBGon = True
         Else
@@ -160,13 +153,12 @@ Partial Public Class setup
 
                 If Supervisor_CheckBox.Checked Then
                     .WriteAttributeString("Supervisor_CheckBox", "ON")
-                    ' This block runs after the BeSlave block, so Form1.BeSlave ends up matching
-                    ' Supervisor_CheckBox, not BeSlave. Swapping the two blocks changes which
-                    ' checkbox decides it.
+                    ' This block runs after the BeSlave block. A checked Supervisor_CheckBox also
+                    ' sets Form1.BeSlave; otherwise the BeSlave choice stays.
                     Form1.BeSlave = True
                 Else
                     .WriteAttributeString("Supervisor_CheckBox", "OFF")
-                    Form1.BeSlave = False
+                    Form1.BeSlave = BeSlave.Checked
                 End If
 
                 .WriteEndElement()
@@ -374,13 +366,7 @@ Partial Public Class setup
 
 
                 .WriteAttributeString("THDSeconds", THDagents.Text)
-                ' Val reads only the leading number and returns 0 for non-numeric text. For
-                ' example, "30s" gives 30 and "abc" gives 0. CInt rounds to even, so "2.5" gives
-                ' 2. A value outside the Integer range makes CInt throw, which lands in the Catch
-                ' below before the writer is closed.
-                Form1.SWsek = CInt(Val(THDagents.Text))
                 .WriteAttributeString("THDqueue", THDqueue.Text)
-                Form1.SWque = CInt(Val(THDqueue.Text))
 
                 If WQeachHour.Checked Then
                     .WriteAttributeString("WQeachHour", "ON")
@@ -453,6 +439,13 @@ Partial Public Class setup
                 .WriteEndElement()
 
                 .Close()
+
+                ' Val reads only the leading number and returns 0 for non-numeric text. For
+                ' example, "30s" gives 30 and "abc" gives 0. CInt rounds to even, so "2.5" gives
+                ' 2. A value outside the Integer range makes CInt throw, which lands in the Catch
+                ' below after the writer is closed.
+                Form1.SWsek = CInt(Val(THDagents.Text))
+                Form1.SWque = CInt(Val(THDqueue.Text))
             End With
 
 
@@ -479,16 +472,25 @@ Partial Public Class setup
 
         Catch ex As Exception
             ' Any exception skips every step after it, including the Form1 updates at the end.
-            ' Only the error number goes to the log, and the dialog still closes.
+            ' The error is logged and shown, and the dialog stays open.
             If Err.Number <> 0 Then
                 FileClose(99)
                 ' The log is appended in the folder Pfad points to at this moment, which may
                 ' already be the newly chosen LogDir.
                 FileOpen(99, Form1.Pfad + "iQM_Event_Log.txt", OpenMode.Append, OpenAccess.ReadWrite) ' Logge 
-                PrintLine(99, Now() & " Warning:" & Str(Err.Number) & " <error in Saving Setup")
+                PrintLine(99, Now() & " Warning:" & Str(Err.Number) & " <error in Saving Setup: " & ex.Message)
                 FileClose(99)
             End If
+            MsgBox("Error in saving setup: " & ex.Message, MsgBoxStyle.Critical, "Setup")
+            Exit Sub
         End Try
+
+        ' ReqReset is set by the change handlers below. The notice depends only on that flag and
+        ' appears once the save has finished.
+        If ReqReset = True Then
+            MsgBox("Please start the application again to become changes effective!", MsgBoxStyle.Information, "Saved! Setup Note")
+            Form1.Vorsicht.Visible = True
+        End If
 
         Me.Hide()
         Form1.NurSetup = False
