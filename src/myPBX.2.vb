@@ -1,6 +1,8 @@
 Partial Public Class myPBX
     Inherits iQM.pbx_wsdl.pbx
 
+    Private KanalJeAgent As New System.Collections.Generic.Dictionary(Of String, Boolean)
+
     ''' <summary>
     ''' Handles one Poll result. With Form1.Supervisor set, only group membership, registration and
     ''' queue counts are updated and sent to clients, then polling is re-armed. Otherwise agent
@@ -392,6 +394,7 @@ Partial Public Class myPBX
                                         'check Info what PHONE to login
 
                                         GroupString = Admin("<show><user cn='" & System.Security.SecurityElement.Escape(Form1.Agent(xag, 1)) & "'/></show>")
+                                        Dim userXml As String = GroupString
 
 
                                         tempptr = InStr(GroupString, "addr=" & Chr(34))
@@ -451,8 +454,8 @@ Partial Public Class myPBX
                                                 If Val(Form1.Agent(xag, 20)) Then
                                                     ' Ring time is the difference between the stamp in
                                                     ' column 20 and now, for example 25 s. Column 20 is
-                                                    ' rewritten on every poll that still sees the alert
-                                                    ' (474), so it measures from the last such poll.
+                                                    ' stamped by the first poll that sees the alert
+                                                    ' (474), so it measures from the start of ringing.
                                                     Sekunden = DateDiff("s", Form1.Agent(xag, 20), Date.Now.ToString)
                                                     If Form1.SWsek > 0 AndAlso Sekunden > Form1.SWsek Then
                                                         Form1.Agent(xag, 33) = Str(Val(Form1.Agent(xag, 33)) + 1)
@@ -553,7 +556,7 @@ Partial Public Class myPBX
                                                 ' With CFUdis, an unconditional forward with a
                                                 ' target makes the agent unavailable (column 3
                                                 ' "False").
-                                                If InStr(GroupString, "type=" & Chr(34) & "cfu" & Chr(34) & "><ep e164=") > 0 Then
+                                                If InStr(userXml, "type=" & Chr(34) & "cfu" & Chr(34) & "><ep e164=") > 0 Then
                                                     Form1.Agent(xag, 3) = "False"
                                                 Else
                                                     Form1.Agent(xag, 3) = "True"
@@ -564,7 +567,7 @@ Partial Public Class myPBX
                                         Else
                                             eli = 10
                                             Form1.Agent(xag, 7) = "True"
-                                            Form1.Agent(xag, 20) = Date.Now.ToString
+                                            If Val(Form1.Agent(xag, 20)) = 0 Then Form1.Agent(xag, 20) = Date.Now.ToString
                                             If Not Form1.PresPrio Then Form1.Agent(xag, 31) = "TRUE"
 
                                         End If
@@ -572,10 +575,11 @@ Partial Public Class myPBX
                                         'take care about time count
 
                                         If UI.channel Then
-                                            ' Kanal is set per matched agent and read later during
-                                            ' the call pass at 968. It holds the value of the last
-                                            ' matched agent of this poll.
+                                            ' KanalJeAgent keeps each matched agent's channel state
+                                            ' for the call pass at 968. Kanal holds the value of the
+                                            ' last matched agent and stands in for an agent not seen.
                                             Kanal = True
+                                            KanalJeAgent(Form1.Agent(xag, 1)) = True
                                             eli = 11
                                             Form1.Agent(xag, 4) = "False"
                                             ' The talk start in column 25 is set only when empty
@@ -596,6 +600,7 @@ Partial Public Class myPBX
 
                                         Else
                                             Kanal = False
+                                            KanalJeAgent(Form1.Agent(xag, 1)) = False
 
 
                                         End If
@@ -1129,7 +1134,7 @@ Partial Public Class myPBX
 
                                                 ' Without an active channel, the talk stamp in
                                                 ' column 45 and the second call are reset.
-                                                If Kanal = False Then
+                                                If Not If(KanalJeAgent.ContainsKey(Form1.Agent(i, 1)), KanalJeAgent(Form1.Agent(i, 1)), Kanal) Then
                                                     Form1.Agent(i, 45) = "0"
                                                     Form1.Agent(i, 38) = "" '24.05.2023
                                                 End If
@@ -1864,11 +1869,11 @@ Partial Public Class myPBX
                                             HUP = Now
                                         End If
                                         HUPspan = Now.Subtract(HUP)
-                                        ' HUPS counts only the minutes and seconds of the span;
-                                        ' hours are dropped, so a wait of 1 h 2 min 5 s gives 125.
+                                        ' HUPS counts the whole span in seconds, so a wait of
+                                        ' 1 h 2 min 5 s gives 3725.
                                         ' The sign is dropped too, so a start stamp in the future
                                         ' still yields a positive value.
-                                        HUPS = HUPspan.Minutes * 60 + HUPspan.Seconds
+                                        HUPS = CInt(Math.Truncate(HUPspan.TotalSeconds))
                                         If HUPS < 0 Then HUPS = HUPS * -1
 
 
@@ -1948,6 +1953,7 @@ Partial Public Class myPBX
 
                                         callInwork = Val(Form1.CW01.Text) - 1
                                         If callInwork < 0 Then callInwork = 0
+                                        Dim waitInwork As Integer = callInwork
 
                                         If topHt = 4 Then
 
@@ -1969,7 +1975,7 @@ Partial Public Class myPBX
                                             End If
                                         End If
 
-                                        If callInwork >= Form1.THCWs Then
+                                        If waitInwork >= Form1.THCWs Then
                                             If Form1.Panel4.BackColor <> Color.OrangeRed Then Form1.Panel4.BackColor = Color.OrangeRed : Agents.Panel4.BackColor = Form1.Panel4.BackColor : Form1.AgentNews = True
 
                                         Else
@@ -2153,7 +2159,7 @@ Partial Public Class myPBX
                                 If stellenHandle.Minutes > Val(Form1.TC01M.Text) Then
                                     stellenHandle = Now - Now
                                     HubFlag = True
-                                ElseIf Val(stellenHandle.Seconds) > Val(Form1.TC01S.Text) Then
+                                ElseIf stellenHandle.Minutes = Val(Form1.TC01M.Text) AndAlso Val(stellenHandle.Seconds) > Val(Form1.TC01S.Text) Then
                                     stellenHandle = Now - Now
                                     HubFlag = True
                                 End If
