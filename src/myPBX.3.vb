@@ -56,7 +56,7 @@ Partial Public Class myPBX
         If boo = False Then
             If reminderIndex <> 0 Then numb = reminderIndex 'remindercall
             If Form1.RRinIVR = True Then
-                If Form1.MisC(numb, 1) = "" Then
+                If Form1.MisC(numb, 1) <> "" Then
                     If Form1.MisC(numb, 3) = "" Then
                         Dim x As Integer = 0
                         Dim i As Integer = 0
@@ -145,13 +145,15 @@ Partial Public Class myPBX
             Loop Until Form1.Mtimer = False
             Form1.Mtimer = True 'show master lock
             If Form1.MasterBuffer.Items.Count > 0 Then
+                Dim vorhanden As Boolean = False
                 For j = 1 To Form1.MasterBuffer.Items.Count
                     If Form1.MasterBuffer.Items(j - 1) <> Nothing Then
-                        If Form1.MasterBuffer.Items(j - 1) <> expStatus & MyUser & "&#" & myGruppe Then
-                            Form1.MasterItem(expStatus & MyUser & "&#" & myGruppe)
+                        If Form1.MasterBuffer.Items(j - 1) = expStatus & MyUser & "&#" & myGruppe Then
+                            vorhanden = True
                         End If
                     End If
             Next
+                If vorhanden = False Then Form1.MasterItem(expStatus & MyUser & "&#" & myGruppe)
         Else
             Form1.MasterItem(expStatus & MyUser & "&#" & myGruppe)
         End If
