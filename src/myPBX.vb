@@ -129,8 +129,10 @@ Partial Public Class myPBX
             ' Invoke runs callPollResult on the UI thread and blocks until it returns, so the poll
             ' stays counted until its result has been handled.
             form.Invoke(SQL, form, e)
-            form.pollActive -= 1
         Catch ex As Exception
+            System.Diagnostics.Trace.WriteLine(Now() & " poll result failed: " & ex.Message)
+        Finally
+            form.pollActive -= 1
         End Try
     End Sub
     Public Sub CntSet()
