@@ -405,7 +405,7 @@ Imports System.Xml
 
         Private Function AdminXml(u As StubUser) As String
             Dim sb As New StringBuilder()
-            ' The attribute order of PBX.md: primary-grp before guid (the program reads its value up to the next space).
+            ' The PBX's attribute order: primary-grp before guid (the program reads its value up to the next space).
             sb.Append("<user cn=""" & Esc(u.Cn) & """ e164=""" & Esc(u.E164) & """ h323=""" & Esc(u.Cn) & """ type=""" & Esc(u.Type) & """")
             If u.Primary <> "" Then sb.Append(" primary-grp=""" & Esc(u.Primary) & """")
             sb.Append(" guid=""" & u.Guid & """ op-conn=""true"">")

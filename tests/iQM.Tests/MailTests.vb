@@ -3,7 +3,7 @@ Imports System.Net.Sockets
 Imports System.Text
 
 ''' <summary>
-''' Issue "Mail reports": the Mail and dump buttons queue mails (eMail), SendEmails sends them by
+''' Mail reports: the Mail and dump buttons queue mails (eMail), SendEmails sends them by
 ''' SMTP (to a sink of this file on 127.0.0.1) or, with no server and domain set, through
 ''' myOutlook to the Outlook stand-in's folder.
 ''' </summary>

@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-''' <summary>Issue "Setup dialog, help window and languages".</summary>
+''' <summary>The setup dialog, the help window and the languages.</summary>
 Public Class SetupTests
     Implements IDisposable
 

@@ -1,6 +1,6 @@
 ''' <summary>
-''' The periodic statistics (issue "Periodic statistics"): quarter, hour and day ends as the
-''' background timer works them, the figures brought up to date at a start, RESET and alarms.
+''' The periodic statistics: quarter, hour and day ends as the background timer works them, the
+''' figures brought up to date at a start, RESET and alarms.
 ''' Nothing listens on the PBX address, so the program runs without a PBX; it is started as a
 ''' service start does (DienstMode), which logs a failed SOAP initialize instead of asking.
 ''' </summary>

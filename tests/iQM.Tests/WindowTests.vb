@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports System.Windows.Forms
 
-''' <summary>Issue "Main window controls, exit and restore".</summary>
+''' <summary>The main window's controls, exit and restore.</summary>
 Public Class WindowTests
     Implements IDisposable
 
