@@ -1,5 +1,5 @@
 ' Stand-in for Microsoft Outlook (a Windows host program that cannot be had here), compiled into
-' iQM. myOutlook (Form1.21.vb) reaches it through CreateObject("Outlook.application"), which finds
+' iQM. myOutlook (Form1.MailQueue.vb) reaches it through CreateObject("Outlook.application"), which finds
 ' this class by its ProgId. It has only what myOutlook calls: CreateItem(0), and on the mail item
 ' Subject, To, HTMLBody, Attachments.Add and Send.
 ' Send writes the message as a text file (headers, a blank line, the body) into the folder that the

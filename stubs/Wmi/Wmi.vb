@@ -1,5 +1,5 @@
 ' Stand-in for WMI (Windows Management Instrumentation), a Windows service that can't be had here.
-' Compiled into the program: IPadapter (Form1.5.vb) asks GetObject("winmgmts:") for
+' Compiled into the program: IPadapter (Form1.SetupLoad.vb) asks GetObject("winmgmts:") for
 ' "SELECT * FROM Win32_NetworkAdapterConfiguration WHERE IPEnabled = True" and reads each
 ' adapter's IPAddress(0). This answers that query from this machine's adapters
 ' (System.Net.NetworkInformation): every adapter that is up and has an address, loopback left out

@@ -53,7 +53,7 @@ Public Class PbxProgramCollection
     Implements ICollectionFixture(Of PbxProgram)
 End Class
 
-''' <summary>Agent and wallboard clients over TCP (Form1.4.vb ListenToConnection).</summary>
+''' <summary>Agent and wallboard clients over TCP (Form1.ClientCommands.vb ListenToConnection).</summary>
 <Collection("PbxProgram")>
 Public Class ClientTests
     Private ReadOnly p As PbxProgram
