@@ -1,6 +1,6 @@
 ' Stand-in for WMI (Windows Management Instrumentation), a Windows service that can't be had here.
 ' Compiled into the program: IPadapter (Form1.SetupLoad.vb) asks GetObject("winmgmts:") for
-' "SELECT * FROM Win32_NetworkAdapterConfiguration WHERE IPEnabled = True" and reads each
+' "SELECT * FROM Win32_NetworkAdapterConfiguration WHERE IPEnabled = True" and keeps the first
 ' adapter's IPAddress(0). This answers that query from this machine's adapters
 ' (System.Net.NetworkInformation): every adapter that is up and has an address, loopback left out
 ' as WMI leaves it out, IPv4 addresses before IPv6 ones.
