@@ -123,14 +123,14 @@ Partial Public Class myPBX
 
 
     Private Sub pollCB(ByVal sender As Object, ByVal e As pbx_wsdl.PollCompletedEventArgs) Handles MyBase.PollCompleted
-        Dim SQL As threadentry2
+        Dim myPollDelegate As threadentry2
         Try
-            SQL = New threadentry2(AddressOf callPollResult)
+            myPollDelegate = New threadentry2(AddressOf callPollResult)
             ' Invoke runs callPollResult on the UI thread and blocks until it returns, so the poll
             ' stays counted until its result has been handled.
-            form.Invoke(SQL, form, e)
+            form.Invoke(myPollDelegate, form, e)
         Catch ex As Exception
-            System.Diagnostics.Trace.WriteLine(Now() & " poll result failed: " & ex.Message)
+            Trace.WriteLine(Now() & " poll result failed: " & ex.Message)
         Finally
             form.pollActive -= 1
         End Try
