@@ -1,7 +1,7 @@
 Partial Public Class myPBX
     Inherits iQM.pbx_wsdl.pbx
 
-    Private KanalJeAgent As New System.Collections.Generic.Dictionary(Of String, Boolean)
+    Private KanalJeAgent As New Dictionary(Of String, Boolean)
 
     ''' <summary>
     ''' Handles one Poll result. With Form1.Supervisor set, only group membership, registration and
