@@ -1873,7 +1873,7 @@ Partial Public Class myPBX
                                         ' 1 h 2 min 5 s gives 3725.
                                         ' The sign is dropped too, so a start stamp in the future
                                         ' still yields a positive value.
-                                        HUPS = CInt(Math.Truncate(HUPspan.TotalSeconds))
+                                        HUPS = Fix(HUPspan.TotalSeconds)
                                         If HUPS < 0 Then HUPS = HUPS * -1
 
 
