@@ -78,11 +78,15 @@ Partial Public Class Form1
                         Else
                             If AESent(Mid(SATZ, 3, 50)) <> ClientpW Then
                                 con.streamw.WriteLine("iQM:0099")
+                                con.refused = True
                             Else
                                 con.streamw.WriteLine("iQM:0000")
+                                con.refused = False
                             End If
                         End If
                     End If
+                    ' After a refused password no command is carried out until a right one.
+                    If con.refused Then Continue Do
                     ' ----- CF List input
                     If Mid(SATZ, 1, 2) = "05" Then
                         For iVal = 0 To 10
@@ -877,27 +881,25 @@ Partial Public Class Form1
                         End If
                     End If
                     If list.Count > 0 Then
-                        If Err.Number = 57 Then
-                            Try
-                                Indy = 1
-                                Do
-                                    ok1 = True
-                                    For loopi = 1 To list.Count
-                                        If list(loopi - 1).nick = con.nick Then
-                                            list.RemoveAt(loopi - 1)
-                                            con.stream.Close()
-                                            con.streamr.Close()
-                                            con.streamw.Close()
-                                            ok1 = False
-                                        End If
-                                        If ok1 = False Then Exit For
-                                    Next
-                                Loop While ok1 = False
-                                Exit Sub
-                            Catch exClose As Exception
-                                ErrorLog(Now & " Event:" & Str(Err.Number) + " error in closing Client " + con.nick)
-                            End Try
-                        End If
+                        Try
+                            Indy = 1
+                            Do
+                                ok1 = True
+                                For loopi = 1 To list.Count
+                                    If list(loopi - 1).nick = con.nick Then
+                                        list.RemoveAt(loopi - 1)
+                                        con.stream.Close()
+                                        con.streamr.Close()
+                                        con.streamw.Close()
+                                        ok1 = False
+                                    End If
+                                    If ok1 = False Then Exit For
+                                Next
+                            Loop While ok1 = False
+                            Exit Sub
+                        Catch exClose As Exception
+                            ErrorLog(Now & " Event:" & Str(Err.Number) + " error in closing Client " + con.nick)
+                        End Try
                     End If
                     Exit Sub
                 End Try

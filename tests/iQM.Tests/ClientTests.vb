@@ -67,8 +67,12 @@ Public Class ClientTests
         Using c As New ClientLink(PbxProgram.ClientPort)
             c.Send("00wrong")
             Assert.Equal("iQM:0099", c.ReadUntil("iQM:00").Last())
+            ' After the refused password a command is not carried out (else it answers iQM:1511).
+            c.Send("11Bob&#Other")
             c.Send("00agents7")
-            Assert.Equal("iQM:0000", c.ReadUntil("iQM:00").Last())
+            Dim lines = c.ReadUntil("iQM:00")
+            Assert.DoesNotContain("iQM:1511", lines)
+            Assert.Equal("iQM:0000", lines.Last())
         End Using
     End Sub
 
@@ -122,5 +126,12 @@ Public Class ClientTests
         Assert.True(ProgramHost.WaitFor(Function() ClientLink.ClientCount() = before - 1, 10), "the closed client stays in the list")
         Assert.True(ProgramHost.WaitFor(Function() ProgramHost.Form.NrAgent.Text = (before - 1).ToString(), 5), "NrAgent still counts the closed client")
         Assert.Contains("Lost connection to Client", ProgramHost.EventLog())
+        ' A command that fails (callback row -1) ends the link as well: the client leaves the list.
+        Using d As New ClientLink(PbxProgram.ClientPort)
+            d.Send("00agents7")
+            d.ReadUntil("iQM:00")
+            d.Send("62-1")
+            Assert.True(ProgramHost.WaitFor(Function() ClientLink.ClientCount() = before - 1, 10), "the client whose command failed stays in the list")
+        End Using
     End Sub
 End Class
