@@ -51,10 +51,9 @@ Partial Public Class Form1
 
             Try
                 If Echoresult = 0 Then
-                    ' Waits just over one second without pumping messages before the second echo,
-                    ' so the form does not respond during this wait.
-                    Dim Wartx As Double = DateAndTime.Timer
-                    Do : Loop Until Val(DateAndTime.Timer) - Val(Wartx) > 1
+                    ' Waits one second without pumping messages before the second echo, so the
+                    ' form does not respond during this wait.
+                    Thread.Sleep(1000)
                     Echoresult = pbxTimer.Echo(pbxSession, pbxKey)
                 End If
                 ' A second failure is only logged here; pbxbroken is set from Echoresult further
@@ -755,9 +754,10 @@ Partial Public Class Form1
                                                 End If
                                             End If
                                             ' Columns 11 to 16 receive the group of supervisor
-                                            ' queue 1 to 6 when the user's reply lists it.
+                                            ' queue 1 to 6 when the user's reply lists it, in
+                                            ' the user's own row only.
                                             For a = 1 To 6
-                                                If Not Q_list_Name(a - 1, 1) = "" Then
+                                                If Not Q_list_Name(a - 1, 1) = "" And Agent(AgentCNT, 2) = sdr.guid Then
                                                     If InStr(pbxUser, "grp name=" & Chr(34) & Q_list_Name(a - 1, 1)) > 0 Then
                                                         Agent(AgentCNT, 10 + a) = Q_list_Name(a - 1, 1)
                                                     End If
@@ -866,7 +866,7 @@ Partial Public Class Form1
                                                             End If
                                                             ErrorLog(Now & " Event: Agent initialisation: " & sdr.cn & " individual wrap up: " & Str(pnt3))
                                                         End If
-                                                        If Not SWQGroup = "" Then
+                                                        If Not SWQGroup = "" And Agent(AgentCNT, 2) = sdr.guid Then
                                                             ' Column 17 is "True" when the second queue's group
                                                             ' entry is static (closes right after the name) or
                                                             ' has dyn="in". Any other dyn value gives "False".

@@ -20,7 +20,7 @@ Public Class PbxTests
             "<QUEUE Queue_Name=""Queue1"" MinDuration=""3"" />" & vbLf &
             "<LAYOUT MonitorLabel=""Hotline"" Language=""English""" & If(supervisor, " _1QueueName=""Queue1""", "") & " />")
         ' A supervisor loads its agents from the agent list.
-        If supervisor Then File.WriteAllLines(dir & "iQMagentlist.txt", {"Alice", "Bob"})
+        If supervisor Then File.WriteAllLines(dir & "iQMagentlist.txt", {"Alice", "Bob", "Carl", "Dora"})
         File.WriteAllText(dir & "scenario.txt",
             "login admin pbxpw" & vbLf &
             "user cn=SOAP type=ep groups=Hotline" & vbLf &
@@ -64,7 +64,9 @@ Public Class PbxTests
         StartBoth(18052, "pbxpw",
             "call at=2 from=0301111 queue=Queue1 wait=1 answer=Alice talk=1" & vbLf &
             "call at=3 from=0302222 queue=Queue1 wait=10" & vbLf &
-            "call at=15 from=0303333 queue=Queue1 wait=1 answer=Bob talk=1" & vbLf, True)
+            "call at=15 from=0303333 queue=Queue1 wait=1 answer=Bob talk=1" & vbLf &
+            "user cn=Carl e164=204 type=ep groups=Other" & vbLf &
+            "user cn=Dora type=ep groups=Hotline:in" & vbLf, True)
         ' Call 1 is answered and ends while call 2 waits on: call 2 stays in the waiting count (965).
         Assert.True(ProgramHost.WaitFor(Function() ProgramHost.Form.Q_list_Cnt(0, 0) = 2 And ProgramHost.Form.Q_list_Cnt(0, 1) = 1, 30), "call 1 answered")
         Assert.False(ProgramHost.WaitFor(Function() ProgramHost.Form.SupCalls(0) <> 1, 5), "call 2 left the waiting count before its end")
@@ -75,6 +77,8 @@ Public Class PbxTests
         ' Alice is logged in to the queue's group, Bob out (the calls they take report them once more).
         Dim agents As Func(Of String) = Function() Text(Function(f) f.Agent(1, 1) & " " & f.Agent(1, 21) & "|" & f.Agent(2, 1) & " " & f.Agent(2, 21))
         Assert.True(ProgramHost.WaitFor(Function() agents() = "Alice IN|Bob OU", 15), agents())
+        ' Carl is not in the queue's group; Dora, skipped for want of a number, leaves his row alone.
+        Assert.Equal("Carl ", Text(Function(f) f.Agent(3, 1) & " " & f.Agent(3, 11)))
     End Sub
 
     <Fact>
