@@ -446,8 +446,7 @@ Partial Public Class Form1
                 If Not Mid(NormNumber, 1, 2) = "00" And Not Mid(NormNumber, 1, 1) = "1" And Not Mid(NormNumber, 1, 1) = "8" Then
                     If Mid(My.Forms.setup.Nprefix.Text, 1, 1) = "+" Then
                         ' This rewrites the setup field itself, so later calls see the 00 form.
-                        ' Only the two characters after "+" are kept.
-                        My.Forms.setup.Nprefix.Text = "00" & Mid(My.Forms.setup.Nprefix.Text, 2, 2)
+                        My.Forms.setup.Nprefix.Text = "00" & Mid(My.Forms.setup.Nprefix.Text, 2)
 
                     End If
                     NormNumber = My.Forms.setup.Nprefix.Text & NormNumber

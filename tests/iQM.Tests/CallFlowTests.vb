@@ -125,6 +125,9 @@ Public Class CallFlowTests
         Assert.True(File.Exists(outb & "Spring.csv"))
         ProgramHost.OnUi(Sub() ProgramHost.Form.CheckOutboundFiles())
         Assert.False(File.Exists(outb & "Spring.csv"), "the campaign file was not deleted")
+        ' A "+" prefix with a three-digit country code keeps all its digits; the trunk 0 goes.
+        ProgramHost.OnUi(Sub() iQM.My.MyProject.Forms.setup.Nprefix.Text = "+353")
+        Assert.Equal("00353891234567", ProgramHost.OnUi(Function() ProgramHost.Form.Outbound_normalize("0891234567")))
     End Sub
 
     <Fact>
