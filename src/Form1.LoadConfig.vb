@@ -437,7 +437,7 @@ Partial Public Class Form1
                                                 Case "CFuser"
                                                     setup.CFuser.Text = reader.Value
                                                 Case "CFpass"
-                                                    setup.CFpass.Text = reader.Value
+                                                    setup.CFpass.Text = AESent(reader.Value)
                                                 Case "CFpath"
                                                     setup.CFpath.Text = reader.Value
                                                     ' CFPfad is Shared, so the loaded path is visible to

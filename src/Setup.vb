@@ -398,7 +398,7 @@ Partial Public Class setup
                 .WriteStartElement("IVR")
                 .WriteAttributeString("IPAddr", IPAddr.Text)
                 .WriteAttributeString("CFuser", CFuser.Text)
-                .WriteAttributeString("CFpass", CFpass.Text)
+                .WriteAttributeString("CFpass", Form1.AESver(CFpass.Text))
                 .WriteAttributeString("CFpath", CFpath.Text)
                 .WriteAttributeString("myOBpath", myOBpath.Text)
 

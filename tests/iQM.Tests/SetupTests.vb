@@ -30,6 +30,7 @@ Public Class SetupTests
                              s.PBXtcpip.Text = NoPbx
                              s.QueueName.Text = "Queue9"
                              s.SerPort.Text = "18302"
+                             s.CFpass.Text = "cfsecret"
                              ' The change notice is a modal box; this save is not about it.
                              iQM.setup.ReqReset = False
                              s.CAS.PerformClick()
@@ -37,6 +38,8 @@ Public Class SetupTests
         Dim xml As String = File.ReadAllText(dir & "iQM_Setup.xml")
         Assert.Contains("Ip_Address=""" & NoPbx & """", xml)
         Assert.Contains("Queue_Name=""Queue9""", xml)
+        ' The call-flow server's password is stored encrypted, as the other passwords are.
+        Assert.DoesNotContain("cfsecret", xml)
         Assert.False(ProgramHost.OnUi(Function() iQM.My.MyProject.Forms.setup.Visible))
 
         ProgramHost.Stop()
@@ -44,6 +47,7 @@ Public Class SetupTests
         Assert.Equal(NoPbx, ProgramHost.OnUi(Function() iQM.My.MyProject.Forms.setup.PBXtcpip.Text))
         Assert.Equal("Queue9", ProgramHost.OnUi(Function() iQM.My.MyProject.Forms.setup.QueueName.Text))
         Assert.Equal("18302", ProgramHost.OnUi(Function() iQM.My.MyProject.Forms.setup.SerPort.Text))
+        Assert.Equal("cfsecret", ProgramHost.OnUi(Function() iQM.My.MyProject.Forms.setup.CFpass.Text))
         Assert.Equal("Hotline", ProgramHost.OnUi(Function() ProgramHost.Form.Ueberschrift.Text))
     End Sub
 
