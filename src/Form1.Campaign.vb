@@ -198,7 +198,7 @@ Partial Public Class Form1
                 ' DoEvents keeps the form responsive, so timer ticks and clicks can run in the
                 ' middle of this wait.
                 Application.DoEvents()
-            Loop Until Val(DateAndTime.Timer) - Val(sec) > 1
+            Loop Until (DateAndTime.Timer - sec + 86400) Mod 86400 > 1 ' Timer starts again at 0 at midnight
         Catch ex As Exception
             Meldung("Error in Waiting for CF " & Err.Number.ToString)
         End Try

@@ -321,7 +321,7 @@ Partial Public Class Form1
                             Dim Wartx As Double = DateAndTime.Timer
                             Do
                                 Application.DoEvents()
-                            Loop Until Val(DateAndTime.Timer) - Val(Wartx) > 1
+                            Loop Until (DateAndTime.Timer - Wartx + 86400) Mod 86400 > 1 ' Timer starts again at 0 at midnight
                         End If
                         pbxSession = 0
                         pbxbroken = True
@@ -909,7 +909,7 @@ Partial Public Class Form1
                             Do
                                 TCPid.Text = returnNUMBER
                                 Application.DoEvents()
-                            Loop Until Val(DateAndTime.Timer) - Val(Wartxf) > 0.1
+                            Loop Until (DateAndTime.Timer - Wartxf + 86400) Mod 86400 > 0.1 ' Timer starts again at 0 at midnight
                         Loop Until EOF(1)
                     End If
                 Catch ex As Exception
@@ -1085,7 +1085,7 @@ Partial Public Class Form1
                             TCPid.Text = returnNUMBER
                             Application.DoEvents()
 
-                        Loop Until Val(DateAndTime.Timer) - Val(Warty) > 0.1
+                        Loop Until (DateAndTime.Timer - Warty + 86400) Mod 86400 > 0.1 ' Timer starts again at 0 at midnight
 
                     Next
                 End If
@@ -1189,7 +1189,7 @@ Partial Public Class Form1
                     Dim Wartx As Double = DateAndTime.Timer
                     Do
                         Application.DoEvents()
-                    Loop Until Val(DateAndTime.Timer) - Val(Wartx) > 0.2
+                    Loop Until (DateAndTime.Timer - Wartx + 86400) Mod 86400 > 0.2 ' Timer starts again at 0 at midnight
                     pbxbroken = False
                     Dim myPollpbx As myPBX
                     myPollpbx = initPollPbxLink()
